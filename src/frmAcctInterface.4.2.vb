@@ -1,0 +1,3 @@
+Partial Public Class frmAcctInterface
+    Inherits DevComponents.DotNetBar.OfficeForm
+End Class

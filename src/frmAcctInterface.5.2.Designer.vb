@@ -1,0 +1,4 @@
+Partial Class frmAcctInterface
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class frmAcctInterface
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+End Class
