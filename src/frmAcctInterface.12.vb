@@ -1,7 +1,7 @@
-Imports cspModCommon
-Imports cspModCommon.modCommon
-Imports cspModComSpread
-Imports cspModComSpread.modComSpread
+Imports pelnodexModCommon
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModComSpread
+Imports pelnodexModComSpread.modComSpread
 Imports MySql.Data.MySqlClient
 
 Partial Public Class frmAcctInterface

@@ -367,7 +367,7 @@ Partial Public Class frmAcctInterface
     Private Function ChungguDept(ByVal cocd As String, ByVal Ym As String) As String
         Dim Query As String = " SELECT * FROM za_dept_daikin "
         Query = Query & " WHERE co_cd = '" & MsSqlText(cocd) & "' "
-        Query = Query & " AND dept_nm = '" & MsSqlText(Left(Ym, 4) & "." & Mid(Ym, 5, 2)) & "' "
+        Query = Query & " AND dept_nm = '" & MsSqlText(Microsoft.VisualBasic.Left(Ym, 4) & "." & Mid(Ym, 5, 2)) & "' "
         Query = Query & " AND ISNULL(to_dt,'') = '' "
         Query = Query & " ORDER BY dept_cd "
 
@@ -493,7 +493,7 @@ Partial Public Class frmAcctInterface
 
     Private Sub snUpdate(ByVal tsnR As modAcctInterface.SnRecord)
         ' The table is chosen by the first four characters of SnYmd.
-        Dim Query As String = " UPDATE sn" & Left(tsnR.SnYmd, 4)
+        Dim Query As String = " UPDATE sn" & Microsoft.VisualBasic.Left(tsnR.SnYmd, 4)
         Query = Query & " SET sn_etc12 = 'Y' "
         Query = Query & " WHERE sn_auto = " & tsnR.Auto & " "
         modCommon.My_EXECUTE(myCon, Query, "")
@@ -511,9 +511,9 @@ Partial Public Class frmAcctInterface
         ' Gaesan "G" rows live in the yearly acctjy table. Others live in the monthly jy table of
         ' the database for the business chosen in cmbsaup_bigup.
         If tbiR.Gaesan = "G" Then
-            Query = " UPDATE acctjy" & Left(tbiR.Ymd, 4)
+            Query = " UPDATE acctjy" & Microsoft.VisualBasic.Left(tbiR.Ymd, 4)
         Else
-            Query = " UPDATE " & DbName & tsaup & ".jy" & Left(tbiR.Ymd, 6)
+            Query = " UPDATE " & DbName & tsaup & ".jy" & Microsoft.VisualBasic.Left(tbiR.Ymd, 6)
         End If
         Query = Query & " SET jy_etc14 = 'Y' "
         Query = Query & " WHERE jy_auto = " & tbiR.Auto & " "

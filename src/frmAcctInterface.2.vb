@@ -83,7 +83,7 @@ Partial Public Class frmAcctInterface
         saup = Replace(dtpSYmd_sunap.Text, "-", "")
         iho = Replace(dtpEYmd_sunap.Text, "-", "")
 
-        k = Left(saup, 4)
+        k = Microsoft.VisualBasic.Left(saup, 4)
         ymd1 = saup
         ymd2 = iho
 
@@ -97,13 +97,13 @@ Partial Public Class frmAcctInterface
         ' Rows live in one table per year, so a span crossing a year end is queried table by
         ' table. For 20231115 to 20240210, sn2023 is read for 20231115 to 20231231 and sn2024 for
         ' 20240101 to 20240210.
-        For i = k To Left(iho, 4)
-            If k <> Left(iho, 4) Then
+        For i = k To Microsoft.VisualBasic.Left(iho, 4)
+            If k <> Microsoft.VisualBasic.Left(iho, 4) Then
                 ymd1 = saup
                 ymd2 = k & "1231"
 
-                If i = Left(iho, 4) Then
-                    ymd1 = Left(iho, 4) & "0101"
+                If i = Microsoft.VisualBasic.Left(iho, 4) Then
+                    ymd1 = Microsoft.VisualBasic.Left(iho, 4) & "0101"
                     ymd2 = iho
                 End If
             End If

@@ -8,7 +8,7 @@ Imports GrapeCity.Spreadsheet.Data
 Imports GrapeCity.Win.Spread.InputMan
 Imports FarPoint.Win
 Imports MySql.Data.MySqlClient
-Imports cspModCommon
+Imports pelnodexModCommon
 
 Partial Public Class frmAcctInterface
     Inherits OfficeForm

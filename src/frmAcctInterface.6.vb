@@ -1,7 +1,7 @@
 Imports MySql.Data.MySqlClient
 
-Imports cspModCommon.modCommon
-Imports cspModComSpread.modComSpread
+Imports pelnodexModCommon.modCommon
+Imports pelnodexModComSpread.modComSpread
 
 Partial Public Class frmAcctInterface
     Inherits DevComponents.DotNetBar.OfficeForm

@@ -68,7 +68,7 @@ Partial Public Class frmAcctInterface
                         SqlText = SqlText & " WHERE gi_week = '" & tclR.Week & "' "
                         SqlText = SqlText & " AND gi_saup = '" & tclR.Saup & "' "
                         SqlText = SqlText & " AND gi_weibgu = '" & tclR.Weibgu & "' "
-                        SqlText = SqlText & " AND gi_yuhyung = '" & Left(tclR.Yuhyung, 2) & "' "
+                        SqlText = SqlText & " AND gi_yuhyung = '" & Microsoft.VisualBasic.Left(tclR.Yuhyung, 2) & "' "
                         If chkNotSend_chunggu.CheckState = CheckState.Checked Then
                             SqlText = SqlText & " AND gi_etc12 <> 'Y' "
                         End If
@@ -110,7 +110,7 @@ Partial Public Class frmAcctInterface
                                         CellX(sprGi.Sheets(0), GiRow, "보훈청구액").Value = Format(Val(Row.Item("gi_bchung")), "#,###")
                                         CellX(sprGi.Sheets(0), GiRow, "입원일자").Value = Dtrim(Row.Item("gi_ibymd") & "")
 
-                                        If chkWg = "1" Or (chkWg = "2" And Left(tclR.Yuhyung, 2) = "08") Then
+                                        If chkWg = "1" Or (chkWg = "2" And Microsoft.VisualBasic.Left(tclR.Yuhyung, 2) = "08") Then
                                             CellX(sprGi.Sheets(0), GiRow, "진료일자").Value = Dtrim(Row.Item("gi_chymd") & "")
                                         Else
                                             CellX(sprGi.Sheets(0), GiRow, "진료일자").Value = Dtrim(Row.Item("gi_inymd") & "")
@@ -118,7 +118,7 @@ Partial Public Class frmAcctInterface
 
                                         CellX(sprGi.Sheets(0), GiRow, "퇴원일자").Value = Dtrim(Row.Item("gi_teymd") & "")
                                         CellX(sprGi.Sheets(0), GiRow, "일련번호").Value = Trim(Row.Item("gi_ilyun") & "")
-                                        CellX(sprGi.Sheets(0), GiRow, "사업기호").Value = IIf(Left(tclR.Yuhyung, 2) = "07", Trim(Row.Item("gi_jabokiho") & ""), Trim(Row.Item("gi_saupkiho") & ""))
+                                        CellX(sprGi.Sheets(0), GiRow, "사업기호").Value = IIf(Microsoft.VisualBasic.Left(tclR.Yuhyung, 2) = "07", Trim(Row.Item("gi_jabokiho") & ""), Trim(Row.Item("gi_saupkiho") & ""))
                                         CellX(sprGi.Sheets(0), GiRow, "tbl").Value = tblName & "." & giTbl
                                         '-------------------------------------------------------------------------------------------------------------------
                                         CellX(sprGi.Sheets(0), GiRow, "week").Value = Trim(Row.Item("gi_week") & "")
@@ -179,7 +179,7 @@ Partial Public Class frmAcctInterface
     Private Function JiwonIltoSeek(ByVal Saup As String, ByVal Weibgu As String, ByVal Chart As String, ByVal Yuhyung As String, ByVal Jinchal As String, ByVal Ymd As String,
                                    ByVal ysCode As String, ByVal jyIlto As Double) As Double
 
-        Dim Tbl As String = "ch" & Left(Ymd, 6)
+        Dim Tbl As String = "ch" & Microsoft.VisualBasic.Left(Ymd, 6)
         Dim SqlText As String
         Dim DrR As DataTable
 

@@ -34,6 +34,7 @@ Module modAcctInterface
         Dim NoRst As DataTable
         Dim SetString As String()
 
+        If Command() <> "" Then setupShow() : Exit Sub
         SqlMsg = " SELECT * FROM setup "
         SqlMsg = SqlMsg & " WHERE su_kwamok = '00' "
         SqlMsg = SqlMsg & " AND su_no = '199' "
@@ -70,6 +71,7 @@ Module modAcctInterface
             .DesktopLocation = New Point(0, 0)
         }
         formMain.Show()
+        Application.Run(formMain)
 
 
     End Sub

@@ -1,4 +1,0 @@
-Partial Class frmAcctInterface
-    Inherits DevComponents.DotNetBar.OfficeForm
-
-End Class

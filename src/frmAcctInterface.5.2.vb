@@ -1,3 +1,0 @@
-Partial Public Class frmAcctInterface
-    Inherits DevComponents.DotNetBar.OfficeForm
-End Class
