@@ -210,7 +210,7 @@ Partial Public Class frmAcctInterface
 
     End Sub
     Private Sub JyDisplay(jyR As jyRecord, aKey As String, bKey As String, Row As Integer, ByRef Kumak As Double, Optional Gaesan As String = "")
-        Dim SName As String = ""
+        Dim SName As String = SunameSearch(jyR.Chart)
         With sprBigup.Sheets(0)
             ' Adds one row but writes at Row, so Row is expected to be the new last row.
             .RowCount += 1
@@ -220,7 +220,6 @@ Partial Public Class frmAcctInterface
             If aKey <> bKey Then
                 .Cells(Row, 1).Value = Dtrim(jyR.Ymd)
                 .Cells(Row, 2).Value = jyR.Chart
-                SName = "" : SName = SunameSearch(jyR.Chart)
                 .Cells(Row, 3).Value = SName : .Cells(Row, 4).Value = jyR.Jinchal
                 .Cells(Row, 5).Value = IIf(jyR.Weibgu = "1", "입원", "외래")
             End If

@@ -267,7 +267,7 @@ NextYm:
         AcctJy = "acctjy" & Microsoft.VisualBasic.Left(jr.Ymd, 4)
 
         ' Records with Toyak = 1 never get an automatic ward charge.
-        If jr.Toyak <> 1 Then
+        If Trim(jr.Toyak) <> "1" Then
             ' Arguments bind by position, so Byungsil receives bs_gubun, ByGubun receives
             ' bs_yewe and IbGubun receives bs_yscode, whatever the local names suggest.
             Call ByungsilSeek(Bscode, Byungsil, ByGubun, IbGubun, jr.Ymd)
