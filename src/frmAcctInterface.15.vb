@@ -1,32 +1,10 @@
 Option Strict Off
 Option Explicit On
 
-Imports MySql.Data.MySqlClient
 Imports pelnodexModCommon.modCommon
 
 Partial Public Class frmAcctInterface
     Inherits DevComponents.DotNetBar.OfficeForm
-
-    ''' <summary>
-    ''' Runs a SELECT whose values are passed as @p0, @p1, ... in order. Like My_SELECT it reports a
-    ''' failure and returns an empty table, so callers can read .Rows straight away.
-    ''' </summary>
-    Private Function ParamSelect(ByVal SQL As String, ByVal ParamArray Values() As Object) As DataTable
-        Dim dt As New DataTable
-        Try
-            Using Cmd As New MySqlCommand(SQL, myCon)
-                For i As Integer = 0 To Values.Length - 1
-                    Cmd.Parameters.AddWithValue("@p" & i, Values(i))
-                Next
-                Using Da As New MySqlDataAdapter(Cmd)
-                    Da.Fill(dt)
-                End Using
-            End Using
-        Catch ex As Exception
-            ErrLog2(ex.Message & " : " & SQL, True)
-        End Try
-        Return dt
-    End Function
 
     ''' <summary>
     ''' Reads only the visit columns the non-covered path uses; every other field keeps the value
@@ -59,8 +37,8 @@ Partial Public Class frmAcctInterface
         Dim Ibymd As String
         ItJinchal = "" : ItYuhyung = "" : Bscode = "" : ItChkYmd = "" : ItGaehyungYmd = "" : beTax = ""
 
-        Dim RS As DataTable = ParamSelect(" SELECT * FROM ich WHERE ch_chart = @p0 AND ch_yuhyung = @p1 AND ch_startymd <= @p2 " &
-                                          " AND ( ch_endymd = '' OR ch_endymd >= @p2 ) ORDER BY ch_startymd DESC LIMIT 1 ", Chart, Yuhyung, Ymd)
+        Dim RS As DataTable = Query(myCon, " SELECT * FROM ich WHERE ch_chart = @p0 AND ch_yuhyung = @p1 AND ch_startymd <= @p2 " &
+                                          " AND ( ch_endymd = '' OR ch_endymd >= @p2 ) ORDER BY ch_startymd DESC LIMIT 1 ", "", Chart, Yuhyung, Ymd)
         If RS.Rows.Count = 0 Then Exit Sub
         With RS.Rows(0)
             Ibymd = Trim(.Item("ch_ibymd") & "")
@@ -81,7 +59,7 @@ Partial Public Class frmAcctInterface
     ''' the visit's type and route are skipped.
     ''' </summary>
     Private Sub eatToTmp(ByVal jrR As jrRecord)
-        Dim RS As DataTable = ParamSelect(" SELECT * FROM bl WHERE bl_saup = @p0 AND bl_chart = @p1 AND bl_ymd = @p2 ORDER BY bl_auto ",
+        Dim RS As DataTable = Query(myCon, " SELECT * FROM bl WHERE bl_saup = @p0 AND bl_chart = @p1 AND bl_ymd = @p2 ORDER BY bl_auto ", "",
                                           jrR.Saup, jrR.Chart, jrR.Ymd)
         If RS.Rows.Count = 0 Then Exit Sub
 
@@ -117,7 +95,7 @@ Partial Public Class frmAcctInterface
         If chkNotSend_bigup.CheckState = CheckState.Checked Then SQL = SQL & " AND a.jy_etc14 <> 'Y' "
         SQL = SQL & " AND a.jy_dc <> '1' ORDER BY a.jy_auto "
 
-        For Each R As DataRow In ParamSelect(SQL, jrR.Auto, jrR.Saup, jrR.Ymd, jrR.Chart).Rows
+        For Each R As DataRow In Query(myCon, SQL, "", jrR.Auto, jrR.Saup, jrR.Ymd, jrR.Chart).Rows
             Application.DoEvents()
             Dim jyR As jyRecord = jyReadFromRs(R)
             bKey = jyR.Ymd & jyR.Chart

@@ -48,6 +48,7 @@ Partial Public Class frmAcctInterface
         Dim InChart As String = "", TopRow As Integer, InKumak As Double
         '--
         InCode = cmbsaup_bigup.SelectedValue
+        Call SetupRead(InCode)
         Call SaupDBNameSearch(InCode, InDbName, "", DbPrefix)
         Dim isNotJumsu As Boolean = If(UCase(WKSREC(InCode).kSetup11) = "Y", True, False)
         ' Relies on the date's string form using "-" separators, so the result is an 8-digit
@@ -133,8 +134,8 @@ Partial Public Class frmAcctInterface
                     If Trim(jrR.Weibgu) = "1" Then
                         Call Itread(jrR.Chart, jrR.Yuhyung, jrR.Ymd, ItJinchal, ItYuhyung, dYmd, ItChkYmd, ItGaehyungYmd, beTax)
                         If Trim(beTax) < "1" Then
-                            If UCase(WSREC.Setup202) = "Y" And Trim(jrR.Ymd) >= Trim(WSREC.Setup203) Then Call eatToTmp(jrR)
-                            If UCase(WSREC.Setup208) = "Y" And Trim(jrR.Ymd) >= Trim(WSREC.Setup209) And jrR.Jinchal = ItJinchal Then
+                            If UCase(Setup202) = "Y" And Trim(jrR.Ymd) >= Trim(Setup203) Then Call eatToTmp(jrR)
+                            If UCase(Setup208) = "Y" And Trim(jrR.Ymd) >= Trim(Setup209) And jrR.Jinchal = ItJinchal Then
                                 If Not (Trim(jrR.Ymd) = Trim(ItChkYmd) And Trim(ItGaehyungYmd) <> "") Then
                                     Call bigupIbwonAutoAdd(jrR, dYmd)
                                 End If

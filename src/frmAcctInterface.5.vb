@@ -293,7 +293,7 @@ Partial Public Class frmAcctInterface
         dbName = "" : SaupDBNameSearch(Saup, dbName, dbTable, "")
 
         ' The rate code depends on the business's KSetup10 and, for "M", on the city flag.
-        If UCase(WKSREC(Saup).kSetup10) = "M" Then
+        If UCase(KSetup10) = "M" Then
             If modCommon.WSREC.CityYn = True Then
                 iCode = "ZZZ92001"
             Else

@@ -34,7 +34,7 @@ Partial Public Class frmAcctInterface
 
         ' Setup42 starting with "Y" takes Startymd as the range start, otherwise Ibymd; either
         ' falls back to Ymd when blank.
-        If UCase(Microsoft.VisualBasic.Left(Trim(WSREC.Setup42), 1)) = "Y" Then
+        If UCase(Microsoft.VisualBasic.Left(Trim(Setup42), 1)) = "Y" Then
             If Trim(blr.Startymd) = "" Then
                 InYmd = blr.Ymd
             Else

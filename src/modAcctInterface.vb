@@ -34,7 +34,7 @@ Module modAcctInterface
         Dim NoRst As DataTable
         Dim SetString As String()
 
-        If Command() <> "" Then setupShow() : Exit Sub
+        If Environment.GetCommandLineArgs().Length = 2 Then setupShow() : Exit Sub
         SqlMsg = " SELECT * FROM setup "
         SqlMsg = SqlMsg & " WHERE su_kwamok = '00' "
         SqlMsg = SqlMsg & " AND su_no = '199' "
@@ -76,7 +76,7 @@ Module modAcctInterface
 
     End Sub
 
-    Private Sub SetupRead(Saup As String)
+    Public Sub SetupRead(Saup As String)
 
         Dim SqlMsg As String
         Dim NoRst As DataTable
