@@ -1,5 +1,6 @@
-' Test support: loads the fixture data, answers the message boxes and dialogs the forms open
-' on this thread (recording what they say), and raises a control's event as a user's action does.
+' Test support: loads the fixture data, starts the program as Main does, answers the message boxes
+' and dialogs the forms open on this thread (recording what they say), and raises a control's event
+' as a user's action does.
 Imports System.Reflection
 Imports MySql.Data.MySqlClient
 
@@ -7,13 +8,45 @@ Imports MySql.Data.MySqlClient
 
 Module Support
 
-    ''' <summary>Reloads tests/fixture.sql into the hospital and accounting databases.</summary>
+    ''' <summary>
+    ''' Makes the program's own account table, then reloads every tests/fixture/*.sql, in name order,
+    ''' into the hospital and accounting databases.
+    ''' </summary>
     Sub LoadFixture()
-        Dim sql = IO.File.ReadAllText(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Support).Assembly.Location), "fixture.sql"))
-        Dim script As New MySqlScript(pelnodexModCommon.modCommon.myCon, sql)
-        script.Execute()
+        modAcctInterface.ACCTTableCreate()
+        Dim dir = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "fixture")
+        For Each f In IO.Directory.GetFiles(dir, "*.sql").OrderBy(Function(x) x, StringComparer.Ordinal)
+            Call New MySqlScript(pelnodexModCommon.modCommon.myCon, IO.File.ReadAllText(f)).Execute()
+        Next
         pelnodexModCommon.modCommon.myCon.ChangeDatabase(pelnodexModCommon.modCommon.WSREC.DBDir)
     End Sub
+
+    ''' <summary>
+    ''' Starts the program as its users do (modAcctInterface.Main), hands the main form to body once
+    ''' it is up, then presses 종료. Returns the messages shown meanwhile.
+    ''' </summary>
+    Function RunMain(body As Action(Of frmAcctInterface)) As List(Of String)
+        Dim failure As Exception = Nothing
+        Dim said As List(Of String) = Nothing
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick,
+            Sub()
+                Dim f = Application.OpenForms.OfType(Of frmAcctInterface).FirstOrDefault()
+                If f Is Nothing OrElse Not f.Visible Then Exit Sub
+                t.Stop()
+                Try
+                    said = Run(Sub() body(f))
+                Catch ex As Exception
+                    failure = ex
+                End Try
+                f.btnExit.PerformClick()
+            End Sub
+        t.Start()
+        Dim main = Run(AddressOf modAcctInterface.Main)
+        t.Dispose()
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+        Return If(said, main)
+    End Function
 
     ''' <summary>
     ''' Runs action while a timer closes each message box (its text goes into the list returned)
