@@ -5,6 +5,17 @@ Imports DotNetBarStandIn
 Namespace DevComponents.DotNetBar
     Public Class OfficeForm
         Inherits Form
+
+        ' The dialogs end themselves with Me.Dispose(). Disposed inside its own modal loop, a Mono
+        ' dialog leaves the form that opened it disabled; so a shown modal form is closed instead,
+        ' which ends the loop as the dispose does on Windows.
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing AndAlso Modal AndAlso Visible Then
+                Close()
+            Else
+                MyBase.Dispose(disposing)
+            End If
+        End Sub
     End Class
 
     Public Class ButtonX
