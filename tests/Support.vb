@@ -55,22 +55,19 @@ Module Support
     Function Run(action As Action, Optional onDialog As Action(Of Form) = Nothing) As List(Of String)
         Dim said As New List(Of String)
         Dim seen As New HashSet(Of Form)
-        Dim busy = False
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick,
             Sub()
-                If busy Then Exit Sub
-                busy = True
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                     If f.GetType().Name = "MessageBoxForm" Then
                         said.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                         f.Close()
                     ElseIf f.Modal AndAlso onDialog IsNot Nothing AndAlso seen.Add(f) Then
-                        busy = False
-                        onDialog(f)
+                        ' Posted, not called: a timer does not tick again inside its own Tick, and
+                        ' the message boxes the dialog opens must still be answered.
+                        f.BeginInvoke(onDialog, f)
                     End If
                 Next
-                busy = False
             End Sub
         t.Start()
         Try
