@@ -145,7 +145,7 @@ Partial Public Class frmAcctInterface
                         ' A date change closes the previous day with a subtotal row before the
                         ' current receipt is written. The accumulators then restart from zero.
                         If tymd <> "" And tymd <> rowYmd Then
-                            SumDisplay(sprSn, "일 계", row, 9, cash, 10, yongkumak, 11, card, 12, dckumak, 13, misukumak, 14, amt, 15, saup_jang_cash, 0, 0, 0, 0)
+                            SumDisplay(sprSn, "일 계", row, 8, cash, 9, yongkumak, 10, card, 11, dckumak, 12, misukumak, 13, amt, 14, saup_jang_cash, 0, 0, 0, 0)
 
                             row = row + 1
                             cash = 0
@@ -217,7 +217,7 @@ Partial Public Class frmAcctInterface
                     Next
                 End With
 
-                SumDisplay(sprSn, "일 계", row, 9, cash, 10, yongkumak, 11, card, 12, dckumak, 13, misukumak, 14, amt, 15, saup_jang_cash, 0, 0, 0, 0)
+                SumDisplay(sprSn, "일 계", row, 8, cash, 9, yongkumak, 10, card, 11, dckumak, 12, misukumak, 13, amt, 14, saup_jang_cash, 0, 0, 0, 0)
 
                 ' Each year's table ends with its own subtotal. Clearing tymd stops the first row
                 ' of the next table from triggering an extra subtotal.
