@@ -99,8 +99,8 @@ Partial Public Class frmAcctInterface
         ' 20240101 to 20240210.
         For i = k To Microsoft.VisualBasic.Left(iho, 4)
             If k <> Microsoft.VisualBasic.Left(iho, 4) Then
-                ymd1 = saup
-                ymd2 = k & "1231"
+                ymd1 = IIf(i = k, saup, i & "0101")
+                ymd2 = i & "1231"
 
                 If i = Microsoft.VisualBasic.Left(iho, 4) Then
                     ymd1 = Microsoft.VisualBasic.Left(iho, 4) & "0101"
