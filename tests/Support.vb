@@ -48,19 +48,24 @@ Module Support
         Return If(said, main)
     End Function
 
+    ' The message lists of the Runs under way, innermost on top: a box goes to the innermost one,
+    ' whichever Run's timer closes it.
+    Private ReadOnly Listening As New Stack(Of List(Of String))
+
     ''' <summary>
     ''' Runs action while a timer closes each message box (its text goes into the list returned)
     ''' and hands any other modal dialog, once, to onDialog.
     ''' </summary>
     Function Run(action As Action, Optional onDialog As Action(Of Form) = Nothing) As List(Of String)
         Dim said As New List(Of String)
+        Listening.Push(said)
         Dim seen As New HashSet(Of Form)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick,
             Sub()
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                     If f.GetType().Name = "MessageBoxForm" Then
-                        said.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                        Listening.Peek().Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                         f.Close()
                     ElseIf f.Modal AndAlso onDialog IsNot Nothing AndAlso seen.Add(f) Then
                         ' Posted, not called: a timer does not tick again inside its own Tick, and
@@ -76,6 +81,7 @@ Module Support
         Finally
             t.Stop()
             t.Dispose()
+            Listening.Pop()
         End Try
         Return said
     End Function
