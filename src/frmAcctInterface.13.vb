@@ -520,6 +520,9 @@ Partial Public Class frmAcctInterface
         Query = Query & " AND jy_ymd = '" & MySqlText(tbiR.Ymd) & "' "
         Query = Query & " AND jy_chart = '" & MySqlText(tbiR.Chart) & "' "
         Query = Query & " AND jy_yscode = '" & MySqlText(tbiR.Code) & "' "
+        ' Line numbers restart with each visit, so the visit's type and route keep a second visit of
+        ' the chart on that day (e.g. on a type change) from being flagged too.
+        Query = Query & " AND jy_yuhyung = '" & MySqlText(tbiR.Yuh) & "' AND jy_jinchal = '" & MySqlText(tbiR.Jinchal) & "' "
 
         modCommon.My_EXECUTE(myCon, Query, "")
 
