@@ -112,7 +112,7 @@ Namespace pelnodexModCommon
             Return Run(con, sql, dbName, Function(c) Fill(New MySqlDataAdapter(DirectCast(c, MySqlCommand))), New DataTable, args)
         End Function
 
-        Friend Function Execute(con As MySqlConnection, sql As String, dbName As String, ParamArray args() As Object) As Integer
+        Public Function Execute(con As MySqlConnection, sql As String, dbName As String, ParamArray args() As Object) As Integer
             Return Run(con, sql, dbName, AddressOf NonQuery, -1, args)
         End Function
 

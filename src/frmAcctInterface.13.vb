@@ -522,9 +522,9 @@ Partial Public Class frmAcctInterface
         Query = Query & " AND jy_yscode = '" & MySqlText(tbiR.Code) & "' "
         ' Line numbers restart with each visit, so the visit's type and route keep a second visit of
         ' the chart on that day (e.g. on a type change) from being flagged too.
-        Query = Query & " AND jy_yuhyung = '" & MySqlText(tbiR.Yuh) & "' AND jy_jinchal = '" & MySqlText(tbiR.Jinchal) & "' "
+        Query = Query & " AND jy_yuhyung = @p0 AND jy_jinchal = @p1 "
 
-        modCommon.My_EXECUTE(myCon, Query, "")
+        modCommon.Execute(myCon, Query, "", tbiR.Yuh, tbiR.Jinchal)
 
     End Sub
 
