@@ -132,8 +132,8 @@ Partial Public Class frmAcctInterface
                     .Cells(nRow, 2).Value = Trim(MyRow("jh_etc2") & "")                'KCode
                     kCode = ""
                     For i = 0 To Me.cmbCode2.Items.Count - 1
-                        If Trim(MyRow("jh_etc2") & "") = Me.cmbCode2.Items.Item(i) Then
-                            kCode = Me.cmbCode2.SelectedText
+                        If Trim(MyRow("jh_etc2") & "") = Me.cmbCode2.Items.Item(i).Key Then
+                            kCode = Me.cmbCode2.Items.Item(i).Value
                             Exit For
                         End If
                     Next
