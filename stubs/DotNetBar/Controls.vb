@@ -91,6 +91,22 @@ Namespace DevComponents.DotNetBar.Controls
             MyBase.OnDrawItem(e)
         End Sub
 
+        ' As on Windows, where unbinding leaves no item selected and so an empty box; Mono keeps the text.
+        Protected Overrides Sub OnDataSourceChanged(e As EventArgs)
+            MyBase.OnDataSourceChanged(e)
+            If DataSource Is Nothing Then Text = ""
+        End Sub
+
+        ' As on Windows, where emptying the box of a DropDown combo unselects its item; Mono keeps it.
+        Public Shadows Property SelectedValue As Object
+            Get
+                Return If(DropDownStyle <> ComboBoxStyle.DropDownList AndAlso Text = "", Nothing, MyBase.SelectedValue)
+            End Get
+            Set(value As Object)
+                MyBase.SelectedValue = value
+            End Set
+        End Property
+
         ' As on Windows: the highlighted part of the edit box, which is empty once focus has left.
         Public Shadows ReadOnly Property SelectedText As String
             Get
