@@ -30,14 +30,9 @@ Public Class BigupTests
         Raise(f.btnOk_bigup, "Click", f.btnOk_bigup, EventArgs.Empty)
     End Sub
 
-    ''' <summary>What a user's key press or click on a plain WinForms control raises.</summary>
-    Private Shared Sub Act(c As Control, method As String, e As EventArgs)
-        GetType(Control).GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
     Private Shared Sub Enter(box As TextBox, text As String)
         box.Text = text
-        Act(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Fire(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
     End Sub
 
     ''' <summary>
@@ -177,31 +172,17 @@ Public Class BigupTests
     <Fact>
     Public Sub ExcelWritesTheListedGrid()
         LoadFixture()
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "bigup-test.xlsx")
-        IO.File.Delete(path)
-        Dim ask = pelnodexModComSpread.modComSpread.AskExcelPath
-        Dim title As String = Nothing
-        pelnodexModComSpread.modComSpread.AskExcelPath = Function(t)
-                                                             title = t
-                                                             Return path
-                                                         End Function
-        Try
-            RunMain(Sub(f)
-                        List(f)
-                        Raise(f.btnExcel_bigup, "Click", f.btnExcel_bigup, EventArgs.Empty)
-                    End Sub)
-        Finally
-            pelnodexModComSpread.modComSpread.AskExcelPath = ask
-        End Try
+        Dim title As String = Nothing, file As List(Of String) = Nothing
+        RunMain(Sub(f)
+                    List(f)
+                    file = Export(Sub() Press(f.btnExcel_bigup), title)
+                End Sub)
         Assert.Equal("회계연동", title)
-        Using wb As New ClosedXML.Excel.XLWorkbook(path)
-            Dim ws = wb.Worksheet(1)
-            Dim line = Function(r As Integer) String.Join("|", {2, 3, 8, 10}.Select(Function(c) ws.Cell(r, c).GetString()))
-            Assert.Equal("일자|차트번호|코드|금액", line(1))
-            Assert.Equal("2024-01-30|00000001|F1|8,000", line(2))
-            Assert.Equal("일 계|||76,000", line(14))
-            Assert.Equal(14, ws.LastRowUsed().RowNumber())
-        End Using
+        Dim line = Function(r As Integer) String.Join("|", {1, 2, 7, 9}.Select(Function(c) file(r).Split("|"c)(c)))
+        Assert.Equal("일자|차트번호|코드|금액", line(0))
+        Assert.Equal("2024-01-30|00000001|F1|8,000", line(1))
+        Assert.Equal("일 계|||76,000", line(13))
+        Assert.Equal(14, file.Count)
     End Sub
 
     <Fact>
@@ -251,7 +232,7 @@ Public Class BigupTests
         Dim seen As New List(Of String)
         RunMain(Sub(f)
                     f.tabsetting.SelectedTabIndex = 3
-                    Pick(Sub() Act(f.lblBigup, "OnClick", EventArgs.Empty),
+                    Pick(Sub() Fire(f.lblBigup, "OnClick", EventArgs.Empty),
                          Sub(dlg)
                              Raise(dlg.sprBigup, "CellClick", dlg.sprBigup, New FarPoint.Win.Spread.CellClickEventArgs(MouseButtons.Right, 0, 2, True, False))
                              seen.Add(dlg.txtMyung.Visible & " " & dlg.txtCode.Visible)

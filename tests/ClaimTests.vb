@@ -164,7 +164,7 @@ Public Class ClaimTests
         Dim title As String = Nothing, sheet As List(Of String) = Nothing
         RunMain(Sub(f)
                     List(f, 0)
-                    sheet = Export(f.btnExcel_chunggu, title)
+                    sheet = Export(Sub() Press(f.btnExcel_chunggu), title)
                 End Sub)
         Assert.Equal("회계연동", title)
         Assert.Equal(3, sheet.Count)

@@ -1,14 +1,7 @@
 ' Tab 수납 (receipts): 조회, 전송 and 엑셀 on the fixture of tests/fixture/10-receipts.sql.
-Imports ClosedXML.Excel
 
 ''' <summary>Steps shared by the receipt and claim tests.</summary>
 Public MustInherit Class ReceiptAndClaimSteps
-
-    ''' <summary>Presses a button item as a click does; a disabled one cannot be pressed.</summary>
-    Protected Shared Sub Press(b As DevComponents.DotNetBar.ButtonItem)
-        Assert.True(b.Enabled, b.Text & " is disabled")
-        Raise(b, "Click", b, EventArgs.Empty)
-    End Sub
 
     ''' <summary>The texts of columns first to last of a grid row, joined by "|".</summary>
     Protected Shared Function Line(spr As FarPoint.Win.Spread.FpSpread, row As Integer, first As Integer, last As Integer) As String
@@ -22,33 +15,6 @@ Public MustInherit Class ReceiptAndClaimSteps
             Function(r) String.Join("/", r("in_dt"), r("in_sq"), r("ln_sq"), r("drcr_fg"), r("acct_cd"), CLng(r("acct_am")),
                                     r("rmk_dc"), r("tr_cd"), r("tr_nm"), r("isu_doc"), r("ct_dept"),
                                     r("ccode_ty") & r("dcode_ty") & r("user1_ty") & r("user2_ty"))).ToList()
-    End Function
-
-    ''' <summary>Presses an 엑셀 button, answering the save prompt with a temporary file; returns the
-    ''' prompt's title and the file's rows (cell texts joined by "|").</summary>
-    Protected Shared Function Export(b As DevComponents.DotNetBar.ButtonItem, ByRef title As String) As List(Of String)
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xlsx")
-        Dim asked As String = Nothing
-        Dim keep = pelnodexModComSpread.modComSpread.AskExcelPath
-        pelnodexModComSpread.modComSpread.AskExcelPath = Function(t)
-                                                             asked = t
-                                                             Return path
-                                                         End Function
-        Try
-            Press(b)
-        Finally
-            pelnodexModComSpread.modComSpread.AskExcelPath = keep
-        End Try
-        title = asked
-        Dim result As List(Of String)
-        Using wb As New XLWorkbook(path)
-            Dim ws = wb.Worksheet(1)
-            Dim cols = ws.Row(1).LastCellUsed().Address.ColumnNumber
-            result = Enumerable.Range(1, ws.LastRowUsed().RowNumber()).Select(
-                Function(r) String.Join("|", Enumerable.Range(1, cols).Select(Function(c) ws.Cell(r, c).GetString()))).ToList()
-        End Using
-        IO.File.Delete(path)
-        Return result
     End Function
 
 End Class
@@ -150,7 +116,7 @@ Public Class ReceiptTests
         Dim title As String = Nothing, sheet As List(Of String) = Nothing
         RunMain(Sub(f)
                     List(f, #2023-12-30#, #2023-12-30#)
-                    sheet = Export(f.btnExcel_sunap, title)
+                    sheet = Export(Sub() Press(f.btnExcel_sunap), title)
                 End Sub)
         Assert.Equal("회계연동", title)
         Assert.Equal({

@@ -13,15 +13,6 @@ Public Class SettingsTests
         Fire(f.cmbgubun, "OnDropDownClosed", EventArgs.Empty)
     End Sub
 
-    ' Calls a control's protected On… method, as the control does when the user acts on it.
-    Private Shared Sub Fire(c As Control, name As String, e As EventArgs)
-        c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
-    Private Shared Sub Press(b As ButtonItem)
-        Raise(b, "Click", b, EventArgs.Empty)
-    End Sub
-
     Private Shared Sub DoubleClick(spr As FpSpread, row As Integer)
         Raise(spr, "CellDoubleClick", spr, New CellClickEventArgs(MouseButtons.Left, row, 0, False, False))
     End Sub
@@ -163,26 +154,14 @@ Public Class SettingsTests
     <Fact>
     Public Sub ExcelOfTheCodeListWritesTheListedCodes()
         LoadFixture()
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "t3-codes.xlsx")
-        IO.File.Delete(path)
-        Dim ask = pelnodexModComSpread.modComSpread.AskExcelPath
-        pelnodexModComSpread.modComSpread.AskExcelPath = Function(title) path
-        Dim grid As String() = Nothing
-        Try
-            RunMain(Sub(f)
-                        Category(f, "0")
-                        grid = Lines(f.sprBigupList, 0, 1, 2, 3, 4)
-                        f.btnExcel.PerformClick()
-                    End Sub)
-        Finally
-            pelnodexModComSpread.modComSpread.AskExcelPath = ask
-        End Try
-        Using wb As New ClosedXML.Excel.XLWorkbook(path)
-            Dim ws = wb.Worksheet(1)
-            Dim file = Enumerable.Range(1, ws.LastRowUsed().RowNumber()).Select(Function(r) String.Join("|", Enumerable.Range(1, 5).Select(Function(c) ws.Cell(r, c).GetString()))).ToArray()
-            Assert.Equal("비급여코드|명칭|부서코드|부서명칭|비고", file(0))
-            Assert.Equal(grid, file.Skip(1))
-        End Using
+        Dim grid As String() = Nothing, file As List(Of String) = Nothing
+        RunMain(Sub(f)
+                    Category(f, "0")
+                    grid = Lines(f.sprBigupList, 0, 1, 2, 3, 4)
+                    file = Export(AddressOf f.btnExcel.PerformClick, Nothing)
+                End Sub)
+        Assert.Equal("비급여코드|명칭|부서코드|부서명칭|비고", file(0))
+        Assert.Equal(grid, file.Skip(1))
         Assert.Contains("SET001|약침|D301|원무과|", grid)
         Assert.Contains("SET002|추나|D302|한방내과|", grid)
         Assert.DoesNotContain(grid, Function(l) l.StartsWith("SET003"))

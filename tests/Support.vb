@@ -98,6 +98,46 @@ Module Support
         If d IsNot Nothing Then d.DynamicInvoke(args)
     End Sub
 
+    ''' <summary>Presses a button item as a click does; a disabled one cannot be pressed.</summary>
+    Sub Press(b As DevComponents.DotNetBar.ButtonItem)
+        Assert.True(b.Enabled, b.Text & " is disabled")
+        Raise(b, "Click", b, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Calls a control's protected On… method, as the control does when the user acts on it.</summary>
+    Sub Fire(c As Control, name As String, e As EventArgs)
+        c.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>
+    ''' Runs press (an 엑셀 button), answering the save prompt with a temporary file; returns the
+    ''' prompt's title and the file's rows (cell texts joined by "|").
+    ''' </summary>
+    Function Export(press As Action, ByRef title As String) As List(Of String)
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xlsx")
+        Dim asked As String = Nothing
+        Dim keep = pelnodexModComSpread.modComSpread.AskExcelPath
+        pelnodexModComSpread.modComSpread.AskExcelPath = Function(t)
+                                                             asked = t
+                                                             Return path
+                                                         End Function
+        Try
+            press()
+        Finally
+            pelnodexModComSpread.modComSpread.AskExcelPath = keep
+        End Try
+        title = asked
+        Dim result As List(Of String)
+        Using wb As New ClosedXML.Excel.XLWorkbook(path)
+            Dim ws = wb.Worksheet(1)
+            Dim cols = ws.Row(1).LastCellUsed().Address.ColumnNumber
+            result = Enumerable.Range(1, ws.LastRowUsed().RowNumber()).Select(
+                Function(r) String.Join("|", Enumerable.Range(1, cols).Select(Function(c) ws.Cell(r, c).GetString()))).ToList()
+        End Using
+        IO.File.Delete(path)
+        Return result
+    End Function
+
     ''' <summary>Rows of a query on the program's hospital connection.</summary>
     Function Rows(sql As String) As DataRowCollection
         Return pelnodexModCommon.modCommon.My_SELECT(pelnodexModCommon.modCommon.myCon, sql, "").Rows
