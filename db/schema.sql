@@ -1,6 +1,6 @@
 -- The hospital database (MariaDB), plainest working form: the tables and views the program reads,
 -- and the settings rows it needs to start. Loadable again at any time: mysql -uroot < db/schema.sql
--- Not here: the tables the program makes itself (account, acctbase, acctjy<yyyy>, test.acctjy<COMNAME>)
+-- Not here: the tables the program makes itself (account, acctjy<yyyy>, test.acctjy<COMNAME>)
 -- and the dated ones (sn<yyyy>, ch<yyyymm>, the sites' jr/jy/js<yyyymm>, the claims' gi…<yyyymm>).
 SET NAMES utf8mb4;
 
@@ -98,6 +98,15 @@ CREATE TABLE IF NOT EXISTS bl (
   bl_ycheck VARCHAR(1) DEFAULT '0', bl_etc1 VARCHAR(255), bl_etc2 VARCHAR(255), bl_etc3 VARCHAR(255),
   bl_etc4 VARCHAR(255), bl_etc5 VARCHAR(255), bl_etc6 VARCHAR(255), bl_etc7 VARCHAR(255), bl_etc8 VARCHAR(255),
   bl_etc9 VARCHAR(255), bl_etc10 VARCHAR(255), KEY (bl_saup, bl_ymd, bl_chart));
+
+-- base departments per site, type and account kind (frmAcctKicho.TableCreate's columns and key):
+-- every sender reads it, whether or not 기초등록 was ever opened
+CREATE TABLE IF NOT EXISTS acctbase (
+  ab_saup CHAR(2) NOT NULL, ab_weibgu VARCHAR(3) DEFAULT '' NOT NULL, ab_yuhyung VARCHAR(2) DEFAULT '' NOT NULL,
+  ab_trcode VARCHAR(20) DEFAULT '', ab_trmyung VARCHAR(255) DEFAULT '', ab_dept VARCHAR(20) DEFAULT '',
+  ab_deptmyung VARCHAR(255) DEFAULT '', ab_dc CHAR(1) DEFAULT '0' NOT NULL, ab_etc1 VARCHAR(255) DEFAULT '',
+  ab_etc2 VARCHAR(255) DEFAULT '', ab_etc3 VARCHAR(255) DEFAULT '', ab_etc4 VARCHAR(255) DEFAULT '',
+  ab_etc5 VARCHAR(255) DEFAULT '', PRIMARY KEY (ab_saup, ab_weibgu, ab_yuhyung, ab_dc));
 
 -- the settings the program needs (kept when already there)
 INSERT IGNORE INTO saupinfo VALUES ('01', '본원', '123-45-67890', 'N'), ('02', '한방병원', '234-56-78901', 'Y');

@@ -123,11 +123,11 @@ Public Class ClaimTests
     Public Sub SendPostsOneVoucherPerAmountOnTheFirstOfTheMonthAndMarksTheClaimsSent()
         LoadFixture()
         Dim left = -1
-        RunMain(Sub(f)
-                    List(f, 0)
-                    Press(f.btnSend_chunggu)
-                    left = f.sprGi.Sheets(0).RowCount
-                End Sub)
+        Dim said = RunMain(Sub(f)
+                               List(f, 0)
+                               Press(f.btnSend_chunggu)
+                               left = f.sprGi.Sheets(0).RowCount
+                           End Sub)
         ' the patient share and the claim, each its own voucher; no department of its own: the claim
         ' month's open one (1401)
         Assert.Equal({
@@ -138,15 +138,16 @@ Public Class ClaimTests
         Assert.Equal({"00000002/04", "00000003/04"},
                      Rows("SELECT gi_chart, gi_yuhyung FROM wgdata01.gi1B1202401 WHERE gi_etc12 = 'Y' ORDER BY gi_section").Cast(Of DataRow).Select(Function(r) r(0) & "/" & r(1)))
         Assert.Equal(0, left)
+        Assert.Empty(said)
     End Sub
 
     <Fact>
     Public Sub SendNetsThePatientShareAndPostsRareDiseaseSupportAndOverCeilingApart()
         LoadFixture()
-        RunMain(Sub(f)
-                    List(f, 1)
-                    Press(f.btnSend_chunggu)
-                End Sub)
+        Dim said = RunMain(Sub(f)
+                               List(f, 1)
+                               Press(f.btnSend_chunggu)
+                           End Sub)
         ' share 60,000 less support 10,000 and over-ceiling 5,000; support of a gongsang H claim under
         ' field 5; the claim has no inpatient mapping and posts nothing
         Assert.Equal({
@@ -156,6 +157,7 @@ Public Class ClaimTests
             "20240101/2/1/4/1039/10000//1001//입원(보험-지원금(희귀)) 2차/1401/",
             "20240101/3/1/3/1036/5000//00000001/김입원/입원(보험-상한초과금) 2차/1401/",
             "20240101/3/1/4/1039/5000//1001//입원(보험-상한초과금) 2차/1401/"}, Journal())
+        Assert.Empty(said)
     End Sub
 
     <Fact>

@@ -72,11 +72,11 @@ Public Class ReceiptTests
     Public Sub SendPostsEachPaymentAsItsOwnVoucherFromTheMappingsAndMarksTheReceiptsSent()
         LoadFixture()
         Dim left = -1
-        RunMain(Sub(f)
-                    List(f, #2023-12-30#, #2023-12-30#)
-                    Press(f.btnSend_sunap)
-                    left = f.sprSn.Sheets(0).RowCount
-                End Sub)
+        Dim said = RunMain(Sub(f)
+                               List(f, #2023-12-30#, #2023-12-30#)
+                               Press(f.btnSend_sunap)
+                               left = f.sprSn.Sheets(0).RowCount
+                           End Sub)
         ' 이외래: cash by bank transfer (field 5), type 05 taking the type 04 mappings; 박수납: cash
         ' (the deleted line 3 mapping left out), card (lines in ac_num order), discount (signed by ac_minus)
         Assert.Equal({
@@ -90,6 +90,7 @@ Public Class ReceiptTests
             "20231230/4/1/4/1019/-1000//1001//외래 수납(할인)/1100/"}, Journal())
         Assert.Equal({1L, 2L, 3L}, Rows("SELECT sn_auto FROM sn2023 WHERE sn_etc12 = 'Y' ORDER BY sn_auto").Cast(Of DataRow).Select(Function(r) CLng(r(0))))
         Assert.Equal(0, left)
+        Assert.Empty(said)
     End Sub
 
     <Fact>
