@@ -57,12 +57,15 @@ CREATE TABLE IF NOT EXISTS jh (
   jh_saupkiho VARCHAR(13) NOT NULL PRIMARY KEY, jh_yuhyung VARCHAR(2) NOT NULL DEFAULT '',
   jh_saupmyung VARCHAR(100) NOT NULL DEFAULT '', jh_etc2 VARCHAR(20) NOT NULL DEFAULT '');
 
--- claim batches of a month
+-- claim batches of a month (cl_lock '1': completed)
 CREATE TABLE IF NOT EXISTS chasulist (
   cl_auto BIGINT NOT NULL AUTO_INCREMENT PRIMARY KEY, cl_yh VARCHAR(1) NOT NULL DEFAULT '0', cl_saup VARCHAR(2) NOT NULL,
   cl_ym VARCHAR(6) NOT NULL, cl_weibgu VARCHAR(1) NOT NULL DEFAULT '', cl_sde VARCHAR(1) NOT NULL DEFAULT '',
   cl_gubun VARCHAR(1) NOT NULL DEFAULT '', cl_chasu VARCHAR(1) NOT NULL DEFAULT '', cl_yuhyung VARCHAR(2) NOT NULL DEFAULT '',
-  cl_week VARCHAR(2) NOT NULL DEFAULT '', cl_chunggu VARCHAR(1) NOT NULL DEFAULT '0', KEY (cl_saup, cl_ym));
+  cl_week VARCHAR(2) NOT NULL DEFAULT '', cl_chunggu VARCHAR(1) NOT NULL DEFAULT '0',
+  cl_symd VARCHAR(8) NOT NULL DEFAULT '', cl_eymd VARCHAR(8) NOT NULL DEFAULT '', cl_lock VARCHAR(1) NOT NULL DEFAULT '',
+  cl_chungno INT NOT NULL DEFAULT 0, cl_jupsuno VARCHAR(20) NOT NULL DEFAULT '', cl_jupsudate VARCHAR(8) NOT NULL DEFAULT '',
+  cl_inuser VARCHAR(20) NOT NULL DEFAULT '', cl_indate VARCHAR(14) NOT NULL DEFAULT '', KEY (cl_saup, cl_ym));
 
 -- admissions, bed history (bscode = ward 3 + room 4 + bed 2), wards and their fee codes, kitchen staff
 CREATE TABLE IF NOT EXISTS ich (

@@ -165,7 +165,7 @@ Partial Public Class frmAcctInterface
 
         ' The first two characters are dropped from br_code, so "09123" gives the site "123".
         strSQL = " SELECT MID(br_code, 3) AS site, br_myung FROM br "
-        strSQL = strSQL & " WHERE strings.Left(br_code, 2) = '09' "
+        strSQL = strSQL & " WHERE LEFT(br_code, 2) = '09' "
         strSQL = strSQL & " ORDER BY br_code ASC "
         myDT = My_SELECT(myCon, strSQL, "")
         If myDT.Rows.Count > 0 Then

@@ -21,7 +21,8 @@ Partial Public Class frmAcctInterface
             .RowCount = 0
         End With
 
-        strSQL = " SELECT cl_yh, cl_saup, cl_ym, cl_weibgu, cl_sde, cl_gubun, cl_chasu, cl_yuhyung, cl_week, cl_chunggu "
+        strSQL = " SELECT cl_yh, cl_saup, cl_ym, cl_weibgu, cl_sde, cl_gubun, cl_chasu, cl_yuhyung, cl_week, cl_chunggu, "
+        strSQL = strSQL & " cl_auto, cl_symd, cl_eymd, cl_lock, cl_chungno, cl_jupsuno, cl_jupsudate, cl_inuser, cl_indate "
         strSQL = strSQL & " FROM chasulist "
         strSQL = strSQL & " WHERE cl_saup = '" & SqlValue(saup) & "' "
         strSQL = strSQL & " AND cl_ym = '" & SqlValue(ym) & "' "
@@ -178,7 +179,7 @@ Partial Public Class frmAcctInterface
     End Sub
 
     ''' <summary>
-    ''' Only these ten key columns are read; every other field keeps the value set by clRecordClear.
+    ''' Reads the columns ListLoad selects; every other field keeps the value set by clRecordClear.
     ''' </summary>
     Private Function clReadFromRs(ByVal dR As DataRow) As modAcctInterface.chasuListRecord
 
@@ -197,6 +198,15 @@ Partial Public Class frmAcctInterface
         R.Yuhyung = Trim(dR!cl_yuhyung & "")
         R.Week = Trim(dR!cl_week & "")
         R.Chunggu = Trim(dR!cl_chunggu & "")
+        R.Auto = Val(dR!cl_auto & "")
+        R.Symd = Trim(dR!cl_symd & "")
+        R.Eymd = Trim(dR!cl_eymd & "")
+        R.Lock = Trim(dR!cl_lock & "")
+        R.chungNO = Val(dR!cl_chungno & "")
+        R.jupsuNO = Trim(dR!cl_jupsuno & "")
+        R.jupsuDate = Trim(dR!cl_jupsudate & "")
+        R.inUser = Trim(dR!cl_inuser & "")
+        R.inDate = Trim(dR!cl_indate & "")
         '읽어낸 DB의 값을 반환
         clReadFromRs = R
 
@@ -248,7 +258,7 @@ Partial Public Class frmAcctInterface
 
     Private Sub cmdExcel_Click(sender As Object, e As EventArgs) Handles btnExcel.Click, btnExcel_bigup.Click, btnExcel_sunap.Click, btnExcel_chunggu.Click
         Dim sp As FarPoint.Win.Spread.FpSpread = Nothing
-        Dim FileName As String = ""
+        Dim FileName As String = "회계연동"
 
         ' Tag is compared late-bound to 0 to 3. A button with any other Tag leaves sp as Nothing
         ' when SaveExcel is called.
@@ -274,7 +284,7 @@ Partial Public Class frmAcctInterface
                 If sprBigupList.Sheets(0).GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data) < 0 Then Exit Sub
                 sp = sprBigupList
         End Select
-        Call pelnodexModComSpread.modComSpread.SaveExcel("회계연동", sp, True)
+        Call pelnodexModComSpread.modComSpread.SaveExcel(FileName, sp, True)
         sp = Nothing
     End Sub
 

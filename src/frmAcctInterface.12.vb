@@ -369,6 +369,12 @@ Partial Public Class frmAcctInterface
         ' Only "1" counts as inpatient; any other value is written as outpatient.
         Weib = IIf(snR.Weibgu = "1", "입원", "외래")
         Han = IIf(WKSREC(CInt(snR.Saup)).kSetup11 = "Y", "한방", "")
+        ' A negative discount stops this record before any of its lines is inserted or it is
+        ' marked sent.
+        If snR.DC < 0 Then
+            Msg("할인금액을 '-'로 저장하셨습니다!" & vbCrLf & "수납내역을 수정하신후 다시 전송 하시기 바랍니다!", MessageBoxButtons.OK, 1, "")
+            Return False
+        End If
         For intI = 1 To 4
             Select Case intI
                 Case 1
@@ -385,10 +391,11 @@ Partial Public Class frmAcctInterface
                         Amt = snR.Cash
                         Sign = "(현금)"
 
-                        If snR.Sunapgu = "5" Then
-                            ' Sunapgu "5" flips the sign: "-" joined to 30000 converts back to
-                            ' -30000. This applies only to plain cash, not to the transfer branch.
-                            Amt = "-" & Amt
+                        If snR.Sunapgu = CodeMyungSeek("수납구분", "5", False, "5", False) Then
+                            ' Sunapgu holds the grid's name of the code; code "5" (refund) flips
+                            ' the sign, so 30000 becomes -30000. This applies only to plain cash,
+                            ' not to the transfer branch.
+                            Amt = -Amt
                         End If
                     End If
                 Case 2
@@ -411,13 +418,6 @@ Partial Public Class frmAcctInterface
 
                 Case 4
                     If snR.DC = 0 Then Continue For
-                    ' A negative discount stops this record before it is marked sent. Lines for
-                    ' cash, cash receipt and card have already been inserted by this point,
-                    ' because slot 4 runs last.
-                    If snR.DC < 0 Then
-                        Msg("할인금액을 '-'로 저장하셨습니다!" & vbCrLf & "수납내역을 수정하신후 다시 전송 하시기 바랍니다!", MessageBoxButtons.OK, 1, "")
-                        Return False
-                    End If
                     Field = "4"
                     Amt = snR.DC
                     Sign = "(할인)"
@@ -480,10 +480,9 @@ Partial Public Class frmAcctInterface
                 tacR.divCd = divCd
                 tacR.drcr = Trim(t("ac_drcr") & "")
                 tacR.Acctcd = Trim(t("ac_code") & "")
-                ' ac_minus is a text prefix joined to the amount before conversion to Double. For
-                ' example, "-" with Amt 15000 gives "-15000", which becomes -15000. An empty
-                ' prefix keeps Amt as it is, and CtAm copies the result.
-                tacR.Amount = IIf(Trim(t("ac_minus") & "") = "", Amt, Trim(t("ac_minus") & "") & Amt)
+                ' ac_minus "-" flips the amount's sign, so 15000 gives -15000 and a refund's -30000
+                ' gives 30000. Any other prefix keeps Amt as it is, and CtAm copies the result.
+                tacR.Amount = IIf(Trim(t("ac_minus") & "") = "-", -Amt, Amt)
                 tacR.CtAm = tacR.Amount
 
                 ' With no fixed trading-partner code, the patient's chart and name act as the

@@ -423,7 +423,7 @@ Partial Public Class frmAcctInterface
     End Sub
 
     Private Sub biRemarkMake(ByVal Comment As String, ByRef Remark As String, ByVal tbiR As modAcctInterface.BigupRecord)
-        If Trim(Remark) <> "" Then Remark = Remark & Space(1)
+        If Trim(Remark) <> "" And Val(Comment) >= 1 And Val(Comment) <= 4 Then Remark = Remark & Space(1)
         Select Case Val(Comment)
             Case 1
                 Remark = Remark & tbiR.Chart

@@ -51,10 +51,10 @@ Partial Public Class frmAcctInterface
         Call SetupRead(InCode)
         Call SaupDBNameSearch(InCode, InDbName, "", DbPrefix)
         Dim isNotJumsu As Boolean = If(UCase(WKSREC(InCode).kSetup11) = "Y", True, False)
-        ' Relies on the date's string form using "-" separators, so the result is an 8-digit
-        ' yyyymmdd that sorts and compares as text.
-        aYmd = Replace(dtpSYmd_bigup.Value, "-", "")
-        bYmd = Replace(dtpEYmd_bigup.Value, "-", "")
+        ' The dates alone, without a time of day, as 8-digit yyyymmdd that sorts and compares as
+        ' text.
+        aYmd = Format(dtpSYmd_bigup.Value, "yyyyMMdd")
+        bYmd = Format(dtpEYmd_bigup.Value, "yyyyMMdd")
         '
         ThisMonth = Strings.Left(aYmd, 6)
         SearchMonth = aYmd

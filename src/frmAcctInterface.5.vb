@@ -335,9 +335,10 @@ Partial Public Class frmAcctInterface
             iRs = Nothing
 
         Catch ex As Exception
-            ' After logging, the function ends without a Return and yields 0, not Kumak.
+            ' After logging, the amount is returned unchanged.
             ErrLog2(ex.Message, False)
         End Try
+        Return Kumak
 
     End Function
 End Class

@@ -86,9 +86,9 @@ Partial Public Class frmAcctInterface
             SaupDBNameSearch(blr.Saup, NowTbl, Bd_TableYm, sJrDb)
             Splek = sJrDb & blr.Saup & ".js" & Microsoft.VisualBasic.Left(CurYm, 6)
 
-            ' Any error while querying this month jumps to NextYm, so that month is skipped
-            ' and the scan continues.
-            On Error GoTo NextYm
+            ' Any error while querying this month is logged and resumes at NextYm, so that month
+            ' is skipped and the scan continues with the handler armed again.
+            On Error GoTo SkipYm
             If TableExist(myCon, "jinryo", sJrDb & blr.Saup, "js" & Microsoft.VisualBasic.Left(CurYm, 6), False) Then
                 Query = " SELECT * FROM " & Splek & " "
                 Query = Query & " WHERE js_saup = '" & MySqlHelper.EscapeString(blr.Saup & "") & "' "
@@ -141,6 +141,10 @@ NextYm:
 
         ' Returns "Y" when a listed code was found, otherwise "".
         skSpecialSeek = Gubun
+        Exit Function
+SkipYm:
+        ErrLog2(Err.Description, False)
+        Resume NextYm
     End Function
 
     ''' <summary>

@@ -199,7 +199,7 @@ Partial Public Class frmAcctInterface
             If DrR.Rows.Count = 0 Then
                 JiwonIltoSeek = jyIlto
             Else
-                Dim ilTo As Single = CSng(jyIlto)
+                Dim ilTo As Double = jyIlto
                 Dim haesu As Integer = 0
 
                 If IsNumeric(Trim((DrR.Rows(0).Item("ch_ilto") & ""))) = True Then

@@ -111,7 +111,6 @@ Partial Public Class frmAcctInterface
 
             Case 4
                 '사업기호
-                Call SaupkihoSetting()
                 cmbYuhyung.SelectedIndex = 0
                 ' Category 4 disables cmbweibgu and cmbdept0. Categories 1 to 3 re-enable them, so
                 ' switching back restores them.
@@ -130,10 +129,12 @@ Partial Public Class frmAcctInterface
         ' The company code comes from SaupNo with dashes removed, so "123-45-67890" becomes
         ' "1234567890". strGubun stays a string; with Option Strict Off the comparisons with 4 and
         ' 0 convert it to a number. Category 1 loads no trading-partner list, and category 4 fills
-        ' cmbCode2 instead of cmbtrcode.
+        ' cmbCode2 instead of cmbtrcode; the business places are listed after it, so their partner
+        ' names can be found there.
         If Val(strGubun) > 1 Then
             If strGubun = 4 Then
                 fenvaZa.modAcctInterface.TrCodeSearch(cmbCode2, strCoCd, 0)
+                Call SaupkihoSetting()
             Else
                 fenvaZa.modAcctInterface.TrCodeSearch(cmbtrcode, strCoCd, 0)
             End If

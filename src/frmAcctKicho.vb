@@ -79,10 +79,11 @@ Public Class frmAcctKicho
 
         ' SelectedText is only the highlighted part of the edit box, so it is often empty. In that
         ' case the name is taken from the shown text after its first four characters. For example,
-        ' "1234 총무과" gives "총무과".
+        ' "1234 총무과" gives "총무과". The partner's name likewise follows its code.
         If Trim(DeptName) = "" Then
             DeptName = Trim(Mid(cmbdept.Text, 5))
         End If
+        If Trim(TrCodeName) = "" Then TrCodeName = Trim(Mid(cmbtrcode.Text, Len(TrCode & "") + 1))
 
         DC = chkDC.CheckValue
 

@@ -151,7 +151,7 @@ Partial Class frmAcctSetup
         Me.txtID.PreventEnterBeep = True
         Me.txtID.Size = New System.Drawing.Size(127, 21)
         Me.txtID.TabIndex = 9
-        Me.txtID.Text = "dzicube"
+        Me.txtID.Text = ""
         '
         'LabelX4
         '
@@ -176,7 +176,7 @@ Partial Class frmAcctSetup
         Me.txtPassword.PreventEnterBeep = True
         Me.txtPassword.Size = New System.Drawing.Size(127, 21)
         Me.txtPassword.TabIndex = 11
-        Me.txtPassword.Text = "YOUR_DB_PASSWORD"
+        Me.txtPassword.Text = ""
         '
         'LabelX5
         '

@@ -18,8 +18,8 @@ Public Class frmAcctSetup
         Dim iStrIP As String = "203.0.113.10"
         Dim iStrPort As String = "1433"
         Dim iStrDbName As String = "DZICUBE"
-        Dim iStrID As String = "dzicube"
-        Dim iStrPassword As String = "YOUR_DB_PASSWORD"
+        Dim iStrID As String = sUser
+        Dim iStrPassword As String = sPw
 
         acctBaseListCheck(iStrIP, iStrPort, iStrDbName, iStrID, iStrPassword)
 

@@ -13,8 +13,9 @@ Module modAcctInterface
     Private sIP As String
     Private sDB As String
     Private sPort As String
-    Private Const sUser = "dzicube"
-    Private Const sPw = "YOUR_DB_PASSWORD"
+    ' The accounting server's login, from the config file (AcctUser, AcctPassword).
+    Friend ReadOnly sUser As String = System.Configuration.ConfigurationManager.AppSettings("AcctUser")
+    Friend ReadOnly sPw As String = System.Configuration.ConfigurationManager.AppSettings("AcctPassword")
 
 
     Public Setup123 As String
@@ -59,7 +60,7 @@ Module modAcctInterface
         End If
         NoRst = Nothing
 
-        ' This connection uses the module constants sUser and sPw, not the ACCT base-list values
+        ' This connection uses the configured sUser and sPw, not the ACCT base-list values
         ' that acctSqlConnect reads. If it fails, the main form is never shown.
         If Not pelnodexModCommon.modCommon.MSSQLConnection(msCon, sIP, sDB, sPort, sUser, sPw) Then
             Call pelnodexModCommon.modCommon.Msg("더존 서버와 연결을 확인하세요!", MessageBoxButtons.OK, 1, "")
@@ -141,8 +142,8 @@ Module modAcctInterface
         Dim SqlMsg As String
 
         ' The table is created only when it is missing and an existing table is never altered, so
-        ' column changes made here do not reach databases that already have it. Any error from the
-        ' CREATE is swallowed with no message.
+        ' column changes made here do not reach databases that already have it. My_EXECUTE logs and
+        ' shows an error from the CREATE.
         If Not TableExist(myCon, "", WSREC.DBDir, "account", False) Then
             Try
                 SqlMsg = " CREATE TABLE account ( "

@@ -21,10 +21,13 @@ Public Class BigupTests
             Function(r) String.Join("|", {1, 2, 3, 5, 6, 7, 9, 10, 20}.Select(Function(c) Convert.ToString(s.Cells(r, c).Value)))).ToArray()
     End Function
 
-    ''' <summary>Opens the 비급여 tab on 2024-01-30 ~ 02-01 (all charts unless prepare says otherwise) and presses 조회.</summary>
+    ''' <summary>
+    ''' Opens the 비급여 tab on 2024-01-30 ~ 02-01 (all charts unless prepare says otherwise; the start
+    ''' keeps a time of day, as a picker may) and presses 조회.
+    ''' </summary>
     Private Shared Sub List(f As frmAcctInterface, Optional prepare As Action = Nothing)
         f.tabsetting.SelectedTabIndex = 1
-        f.dtpSYmd_bigup.Value = #2024-01-30#
+        f.dtpSYmd_bigup.Value = #2024-01-30 09:30#
         f.dtpEYmd_bigup.Value = #2024-02-01#
         If prepare IsNot Nothing Then prepare()
         Raise(f.btnOk_bigup, "Click", f.btnOk_bigup, EventArgs.Empty)
@@ -177,7 +180,7 @@ Public Class BigupTests
                     List(f)
                     file = Export(Sub() Press(f.btnExcel_bigup), title)
                 End Sub)
-        Assert.Equal("회계연동", title)
+        Assert.Equal("비급여데이터(2024-01-30 ~ 2024-02-01)", title)
         Dim line = Function(r As Integer) String.Join("|", {1, 2, 7, 9}.Select(Function(c) file(r).Split("|"c)(c)))
         Assert.Equal("일자|차트번호|코드|금액", line(0))
         Assert.Equal("2024-01-30|00000001|F1|8,000", line(1))

@@ -22,7 +22,7 @@ Public Class ClaimTests
     <Fact>
     Public Sub BatchListShowsTheMonthsBatchesWithTheirSumsAndConfirmCloses()
         LoadFixture()
-        Dim lines As New List(Of String), shown = False, closed = True, enabled = False, title = ""
+        Dim lines As New List(Of String), shown = False, closed = True, enabled = False, title = "", done = ""
         RunMain(Sub(f)
                     Batches(f, #2024-01-01#)
                     shown = f.pnlChasu.Visible
@@ -30,6 +30,7 @@ Public Class ClaimTests
                     For r = 0 To f.sprList.Sheets(0).RowCount - 1
                         lines.Add(Line(f.sprList, r, 0, 14))
                     Next
+                    done = Line(f.sprList, 1, 15, 21)
                     f.btnSelect.PerformClick()
                     closed = Not f.pnlChasu.Visible
                     enabled = f.btnOk_chunggu.Enabled AndAlso f.btnSend_chunggu.Enabled AndAlso f.btnExcel_chunggu.Enabled
@@ -40,8 +41,10 @@ Public Class ClaimTests
         ' share, claim, disability, support, over-ceiling: each batch's own table and type
         Assert.Equal({
             "True||1|04 건강보험|01|원청구|외래||70,000|70,000|21,000|49,000||1,000|",
-            "True||2|04 건강보험|01|보완|입원||300,000|300,000|60,000|240,000||10,000|5,000",
+            "True|완료|2|04 건강보험|01|보완|입원||300,000|300,000|60,000|240,000||10,000|5,000",
             "True||1|05 의료급여|01|원청구|외래||10,000|10,000||10,000|||"}, lines)
+        ' the completed batch's dates, claim and receipt numbers, user and time
+        Assert.Equal("2024-01-01|2024-01-31|0007|J123|2024-02-10|kim|2024-02-05 09:30:00", done)
         Assert.True(closed)
         Assert.True(enabled)
     End Sub
@@ -168,7 +171,7 @@ Public Class ClaimTests
                     List(f, 0)
                     sheet = Export(Sub() Press(f.btnExcel_chunggu), title)
                 End Sub)
-        Assert.Equal("회계연동", title)
+        Assert.Equal("청구데이터(2024-01)", title)
         Assert.Equal(3, sheet.Count)
         Assert.StartsWith("C|유형|차수|외/입|차트번호|수진자명|수진자총액|요양비용총액|본인부담금|청구금액|장애인의료비|지원금|상한초과금|보훈청구액|입원일자|진료일자     시작일자|퇴원일자|일련번호|사업기호|week|", sheet(0))
         Assert.StartsWith("True|건강보험|1 차|외래|00000002|이외래|50,000|50,000|15,000|35,000||||||2024-01-05||0001||01|01|01|04|2|0|20240105|0|B|", sheet(1))

@@ -94,11 +94,11 @@ Public Class ReceiptTests
     End Sub
 
     <Fact>
-    Public Sub SendRefusesANegativeDiscountAndSendsNoUntickedReceipt()
+    Public Sub SendRefusesANegativeDiscountWholeFlipsARefundAndSendsNoUntickedReceipt()
         LoadFixture()
         Dim charts As New List(Of String)
         Dim said = RunMain(Sub(f)
-                               List(f, #2024-01-02#, #2024-01-02#)
+                               List(f, #2024-01-02#, #2024-01-03#)
                                f.sprSn.Sheets(0).Cells(1, 0).Value = False
                                Press(f.btnSend_sunap)
                                For r = 0 To f.sprSn.Sheets(0).RowCount - 1
@@ -106,8 +106,12 @@ Public Class ReceiptTests
                                Next
                            End Sub)
         Assert.Equal({"할인금액을 '-'로 저장하셨습니다!" & vbCrLf & "수납내역을 수정하신후 다시 전송 하시기 바랍니다!"}, said)
-        Assert.DoesNotContain(Journal(), Function(l) l.Contains("/1014/"))
-        Assert.Empty(Rows("SELECT * FROM sn2024 WHERE sn_etc12 = 'Y'"))
+        ' 김입원's card is not posted either; 이외래's refund (수납구분 5) posts its cash negated, and
+        ' ac_minus negates it once more
+        Assert.Equal({
+            "20240103/1/1/3/1011/9000/이외래/00000002/이외래/입원 수납(현금)/1100/D1P1U1M1",
+            "20240103/1/2/4/1019/-9000//1001//입원 수납(현금)/1100/"}, Journal())
+        Assert.Equal({3L}, Rows("SELECT sn_auto FROM sn2024 WHERE sn_etc12 = 'Y'").Cast(Of DataRow).Select(Function(r) CLng(r(0))))
         Assert.Equal({"00000001", "00000003", ""}, charts)
     End Sub
 
@@ -119,7 +123,7 @@ Public Class ReceiptTests
                     List(f, #2023-12-30#, #2023-12-30#)
                     sheet = Export(Sub() Press(f.btnExcel_sunap), title)
                 End Sub)
-        Assert.Equal("회계연동", title)
+        Assert.Equal("수납데이터(2023-12-30 ~ 2023-12-30)", title)
         Assert.Equal({
             "C|수납일자|영수번호|차트번호|유형|성명|수납구분|마감구분|현금|현금영수증|카드|할인|미수금|통장입금|생활유지비|시작일자|종료일자|사업|외/입|snAuto",
             "True|2023-12-30|0001|00000002|05|이외래|수납|퇴원|5,000||||2,500|5,000|3,000|2023-12-01|2023-12-30|01|2|2",

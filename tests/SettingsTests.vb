@@ -137,15 +137,17 @@ Public Class SettingsTests
     <Fact>
     Public Sub MatchingABusinessPlaceToAPartnerShowsThePartnerInTheList()
         LoadFixture()
-        Dim list As String() = Nothing, picked = ""
+        Dim opened As String() = Nothing, list As String() = Nothing, picked = ""
         RunMain(Sub(f)
                     Category(f, "4")
+                    opened = Lines(f.sprSaupKiho, 0, 3)
                     f.cmbCode1.SelectedValue = "2345678" : f.cmbCode2.SelectedValue = "00302"
                     Press(f.btnSave_setup)
                     list = Lines(f.sprSaupKiho, 0, 1, 2, 3, 4)
                     DoubleClick(f.sprSaupKiho, 0)
                     picked = f.cmbCode1.SelectedValue & "|" & f.cmbCode2.SelectedValue
                 End Sub)
+        Assert.Equal({"1234567|00303   한방손해보험", "2345678|"}, opened)
         Assert.Equal({"1234567|한방손보|00303|00303   한방손해보험|07", "2345678|산재사업장|00302|00302   근로복지공단|08"}, list)
         Assert.Equal("00302", Rows("SELECT jh_etc2 FROM jh WHERE jh_saupkiho = '2345678'")(0)(0))
         Assert.Equal("1234567|00303", picked)
@@ -180,6 +182,7 @@ Public Class SettingsTests
                             Fire(k.cmbSaup, "OnDropDownClosed", EventArgs.Empty)
                             before = Lines(k.sprAcctbase, Enumerable.Range(0, 10).ToArray())
                             k.cmbYuhyung.SelectedValue = "05" : k.cmbweibgu.SelectedValue = "2" : k.cmbdept.SelectedValue = "S301"
+                            k.cmbtrcode.SelectedValue = "00101"
                             k.btnSave.PerformClick()
                             after = Lines(k.sprAcctbase, 0, 1, 4, 5)
                             k.btnExit.PerformClick()
@@ -187,7 +190,7 @@ Public Class SettingsTests
                 End Sub)
         Assert.Equal({"자보|입원|||S301|기초총무|02|07|1|0", "산재|외래|||S301|기초총무|02|08|2|0"}, before)
         Assert.Equal({"의료급여|외래|S301|기초총무", "자보|입원|S301|기초총무", "산재|외래|S301|기초총무"}, after)
-        Assert.Equal("S301|기초총무|0", Rows("SELECT CONCAT_WS('|', ab_dept, ab_deptmyung, ab_dc) FROM acctbase WHERE ab_saup = '02' AND ab_weibgu = '2' AND ab_yuhyung = '05'")(0)(0))
+        Assert.Equal("00101|기초거래처|S301|기초총무|0", Rows("SELECT CONCAT_WS('|', ab_trcode, ab_trmyung, ab_dept, ab_deptmyung, ab_dc) FROM acctbase WHERE ab_saup = '02' AND ab_weibgu = '2' AND ab_yuhyung = '05'")(0)(0))
     End Sub
 
     <Fact>
