@@ -765,10 +765,10 @@ Partial Class frmAcctInterface
         Me.sprAcct_Sheet1.ColumnFooter.DefaultStyle.Locked = False
         Me.sprAcct_Sheet1.ColumnFooterSheetCornerStyle.BackColor = System.Drawing.Color.Empty
         Me.sprAcct_Sheet1.ColumnFooterSheetCornerStyle.ForeColor = System.Drawing.Color.Empty
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
-        InitializeComponentPart5()
+        InitializeSettingsEditor()
+        InitializeSettingsTab()
+        InitializeBigupTab()
+        InitializeChungguTab()
     End Sub
 
 End Class
