@@ -68,7 +68,7 @@ Partial Public Class frmAcctInterface
                 .Cells(Row, 15).Value = Dtrim(R.Symd)
                 .Cells(Row, 16).Value = Dtrim(R.Eymd)
                 ' This zero-pads to four digits, so 7 becomes "0007".
-                .Cells(Row, 17).Value = Format(Val(R.chungNO), "0000")
+                .Cells(Row, 17).Value = Format(R.chungNO, "0000")
                 .Cells(Row, 18).Value = Trim(R.jupsuNO)
                 .Cells(Row, 19).Value = Dtrim(R.jupsuDate)
                 .Cells(Row, 20).Value = Trim(R.inUser)
@@ -127,9 +127,7 @@ Partial Public Class frmAcctInterface
                     dtSum = Nothing
                 End If
 
-                Dim strLock As String
-                strLock = Trim(R.Lock)
-                If strLock = "1" Then
+                If Trim(R.Lock) = "1" Then
                     .Cells(Row, 0, Row, .ColumnCount - 1).BackColor = Color.FromArgb(252, 194, 252)
                 End If
 
@@ -215,15 +213,15 @@ Partial Public Class frmAcctInterface
 
 #Region "설정 Method"
 
-    Private Sub btnDel_steup_Click(sender As Object, e As EventArgs) Handles btnDel_steup.Click
+    Private Sub btnDel_setup_Click(sender As Object, e As EventArgs) Handles btnDel_setup.Click
         Dim R As modAcctInterface.SetRecord
         Dim strSQL As String
 
         ' "0" clears the department mapping on the site's item table instead of touching account.
         If cmbgubun.SelectedValue = "0" Then '비급여
-            Dim DBName As String = ""
-            Call SaupDBNameSearch(cmbSaup_setup.SelectedValue, DBName, "", "")
-            strSQL = " UPDATE " & DBName & " SET ys_acctdept = '' "
+            Dim ysTbl As String = ""
+            Call SaupDBNameSearch(cmbSaup_setup.SelectedValue, ysTbl, "", "")
+            strSQL = " UPDATE " & ysTbl & " SET ys_acctdept = '' "
             strSQL = strSQL & " ,ys_acctmyung = '' "
             ' The item code is taken from the first 20 characters of lblys and trimmed, so the
             ' label text must start with the code.
@@ -293,8 +291,8 @@ Partial Public Class frmAcctInterface
 
         R = New modAcctInterface.SetRecord
 
-        Dim DBName As String
-        Call SaupDBNameSearch(cmbSaup_setup.SelectedValue, DBName, "", "")
+        Dim ysTbl As String
+        Call SaupDBNameSearch(cmbSaup_setup.SelectedValue, ysTbl, "", "")
         Dim strSQL As String
         Dim Gubun As String
 
@@ -311,17 +309,17 @@ Partial Public Class frmAcctInterface
             Call pelnodexModCommon.modCommon.My_EXECUTE(myCon, strSQL, "")
             Call SaupkihoSetting()
         ElseIf Gubun = "0" Then
-            Dim myys As String = Trim(Microsoft.VisualBasic.Left(lblys.Text, 20))
+            Dim ysCode As String = Trim(Microsoft.VisualBasic.Left(lblys.Text, 20))
             ' The department combo text is code and name separated by three spaces. With fewer
             ' than two parts nothing is written, but the list is still reloaded and the inputs
             ' reset.
-            Dim str = Split(cmbdept1.Text, Space(3))
-            If UBound(str) >= 1 Then
-                Dim acctdept As String = str(0)
-                Dim acctmyung As String = str(1)
-                strSQL = " UPDATE " & DBName & " SET ys_acctdept = '" & SqlValue(acctdept) & "' "
+            Dim Tarr = Split(cmbdept1.Text, Space(3))
+            If UBound(Tarr) >= 1 Then
+                Dim acctdept As String = Tarr(0)
+                Dim acctmyung As String = Tarr(1)
+                strSQL = " UPDATE " & ysTbl & " SET ys_acctdept = '" & SqlValue(acctdept) & "' "
                 strSQL = strSQL & " ,ys_acctmyung = '" & SqlValue(acctmyung) & "' "
-                strSQL = strSQL & " WHERE ys_code = '" & SqlValue(myys) & "' "
+                strSQL = strSQL & " WHERE ys_code = '" & SqlValue(ysCode) & "' "
                 Call pelnodexModCommon.modCommon.My_EXECUTE(myCon, strSQL, "")
             End If
             Call BigupListLoad()
@@ -347,7 +345,7 @@ Partial Public Class frmAcctInterface
             ' For gubun "1" the department is also copied onto the item row whose ys_code equals
             ' the bigup code.
             If R.Gubun = "1" Then
-                strSQL = " UPDATE " & DBName & " SET ys_acctdept ='" & SqlValue(R.Deptcode) & "' "
+                strSQL = " UPDATE " & ysTbl & " SET ys_acctdept ='" & SqlValue(R.Deptcode) & "' "
                 strSQL = strSQL & " ,ys_acctmyung = '" & SqlValue(R.deptmyung) & "' "
                 strSQL = strSQL & " WHERE ys_code = '" & SqlValue(R.Bigup) & "' "
                 Call pelnodexModCommon.modCommon.My_EXECUTE(myCon, strSQL, "")
@@ -360,7 +358,7 @@ Partial Public Class frmAcctInterface
     End Sub
 
     Private Function SaveChk() As Boolean
-        Dim rtnVal As String = True
+        Dim rtnVal As Boolean = True
 
         If cmbfield.Text = "" Then
             Msg("항목이 선택되지 않았습니다!", MessageBoxButtons.OK, 1, "")

@@ -108,7 +108,7 @@ Partial Class frmAcctInterface
         Me.ItemPanel4 = New DevComponents.DotNetBar.ItemPanel()
         Me.btnBase = New DevComponents.DotNetBar.ButtonItem()
         Me.btnSave_setup = New DevComponents.DotNetBar.ButtonItem()
-        Me.btnDel_steup = New DevComponents.DotNetBar.ButtonItem()
+        Me.btnDel_setup = New DevComponents.DotNetBar.ButtonItem()
         Me.LabelX8 = New DevComponents.DotNetBar.LabelX()
         Me.cmbSaup_setup = New DevComponents.DotNetBar.Controls.ComboBoxEx()
         Me.LabelX9 = New DevComponents.DotNetBar.LabelX()

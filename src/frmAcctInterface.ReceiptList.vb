@@ -10,9 +10,9 @@ Partial Public Class frmAcctInterface
     Public WithEvents lblys As DevComponents.DotNetBar.LabelX
     Public WithEvents sprBigupList As FarPoint.Win.Spread.FpSpread
 
-    Private Sub btnOk_sunap_Click(sender As Object, e As EventArgs) Handles btnOk_chunggu.Click, btnOk_bigup.Click, btnOk_sunap.Click
-        ' Tag 0 is receipts, 1 is business and 2 is billing. The same value selects the button
-        ' group in ButtonEnabled.
+    Private Sub btnOk_Click(sender As Object, e As EventArgs) Handles btnOk_chunggu.Click, btnOk_bigup.Click, btnOk_sunap.Click
+        ' Tag 0 is receipts, 1 is non-covered charges and 2 is billing. The same value selects the
+        ' button group in ButtonEnabled.
         ButtonEnabled(sender.tag, False)
 
         Select Case sender.tag
@@ -54,13 +54,13 @@ Partial Public Class frmAcctInterface
 
     Private Sub SnList()
 
-        Dim saup As String
+        Dim sYmd As String
         Dim stmp As String
         Dim selSaup As String
         Dim ymd1 As String
         Dim ymd2 As String
         Dim tymd As String
-        Dim iho As String
+        Dim eYmd As String
         Dim rowYmd As String
 
         Dim cash As Double
@@ -80,12 +80,12 @@ Partial Public Class frmAcctInterface
 
         ' Strips the dashes so the picker text becomes yyyyMMdd, with the first four characters as
         ' the year.
-        saup = Replace(dtpSYmd_sunap.Text, "-", "")
-        iho = Replace(dtpEYmd_sunap.Text, "-", "")
+        sYmd = Replace(dtpSYmd_sunap.Text, "-", "")
+        eYmd = Replace(dtpEYmd_sunap.Text, "-", "")
 
-        k = Microsoft.VisualBasic.Left(saup, 4)
-        ymd1 = saup
-        ymd2 = iho
+        k = Microsoft.VisualBasic.Left(sYmd, 4)
+        ymd1 = sYmd
+        ymd2 = eYmd
 
         With sprSn.Sheets(0)
             If .RowCount > 1 Then
@@ -97,14 +97,14 @@ Partial Public Class frmAcctInterface
         ' Rows live in one table per year, so a span crossing a year end is queried table by
         ' table. For 20231115 to 20240210, sn2023 is read for 20231115 to 20231231 and sn2024 for
         ' 20240101 to 20240210.
-        For i = k To Microsoft.VisualBasic.Left(iho, 4)
-            If k <> Microsoft.VisualBasic.Left(iho, 4) Then
-                ymd1 = IIf(i = k, saup, i & "0101")
+        For i = k To Microsoft.VisualBasic.Left(eYmd, 4)
+            If k <> Microsoft.VisualBasic.Left(eYmd, 4) Then
+                ymd1 = IIf(i = k, sYmd, i & "0101")
                 ymd2 = i & "1231"
 
-                If i = Microsoft.VisualBasic.Left(iho, 4) Then
-                    ymd1 = Microsoft.VisualBasic.Left(iho, 4) & "0101"
-                    ymd2 = iho
+                If i = Microsoft.VisualBasic.Left(eYmd, 4) Then
+                    ymd1 = Microsoft.VisualBasic.Left(eYmd, 4) & "0101"
+                    ymd2 = eYmd
                 End If
             End If
 

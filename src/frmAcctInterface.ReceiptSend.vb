@@ -190,7 +190,7 @@ Partial Public Class frmAcctInterface
 
 #Region "수납작업"
 
-    Private Sub btnSelect_Click_Click(sender As Object, e As EventArgs) Handles btnSelect.Click
+    Private Sub btnSelect_Click(sender As Object, e As EventArgs) Handles btnSelect.Click
         pnlChasu.Visible = False
         ButtonEnabled(2, True)
     End Sub
@@ -350,14 +350,14 @@ Partial Public Class frmAcctInterface
     Private Function snRSend(ByVal snR As SnRecord) As Boolean
         Dim Field As String
         Dim Amt As Double
-        Dim Sign As String
+        Dim Doc As String
         Dim CoCode As String
         Dim DivCode As String
-        Dim saupNO As String
+        Dim saupNo As String
 
         Dim Weib As String
-        Dim han As String
-        dim intI as integer
+        Dim Han As String
+        Dim intI As Integer
 
         ' The site code indexes WKSREC through CInt, so it must be numeric text. Dashes are
         ' stripped from the business number before the company and division lookups.
@@ -385,11 +385,11 @@ Partial Public Class frmAcctInterface
                     If snR.Tongjang > 0 Then
                         Field = "5"
                         Amt = snR.Tongjang
-                        Sign = "(통장)"
+                        Doc = "(통장)"
                     Else
                         Field = "1"
                         Amt = snR.Cash
-                        Sign = "(현금)"
+                        Doc = "(현금)"
 
                         If snR.Sunapgu = CodeMyungSeek("수납구분", "5", False, "5", False) Then
                             ' Sunapgu holds the grid's name of the code; code "5" (refund) flips
@@ -403,29 +403,29 @@ Partial Public Class frmAcctInterface
                     If snR.Tongjang > 0 Then
                         Field = "5"
                         Amt = snR.Tongjang
-                        Sign = "(통장)"
+                        Doc = "(통장)"
                     Else
                         Field = "2"
                         Amt = snR.CashYong
-                        Sign = "(현금영수증)"
+                        Doc = "(현금영수증)"
                     End If
 
                 Case 3
                     If snR.Card = 0 Then Continue For
                     Field = "3"
                     Amt = snR.Card
-                    Sign = "(카드)"
+                    Doc = "(카드)"
 
                 Case 4
                     If snR.DC = 0 Then Continue For
                     Field = "4"
                     Amt = snR.DC
-                    Sign = "(할인)"
+                    Doc = "(할인)"
                 Case 5
                     Continue For
             End Select
             If intI <> 5 Then
-                snRSendSub(snR, CoCode, DivCode, Field, Weib, Han, Amt, Sign)
+                snRSendSub(snR, CoCode, DivCode, Field, Weib, Han, Amt, Doc)
             End If
         Next
         Return True
@@ -436,14 +436,14 @@ Partial Public Class frmAcctInterface
     ''' type. When there are no mapping rows, nothing is written.
     ''' </summary>
     Private Sub snRSendSub(ByVal tsnR As SnRecord, ByVal cocd As String, ByVal divCd As String,
-                           ByVal Field As String, ByVal Weib As String, ByVal Hanbag As String, ByVal Amt As Double, ByVal Doc As String)
+                           ByVal Field As String, ByVal Weib As String, ByVal Hanbang As String, ByVal Amt As Double, ByVal Doc As String)
 
         Dim SQL As String
         Dim myTable As DataTable
         Dim tacR As AcctRecord
         Dim iSeq As Double
         Dim wYuh As String
-        Dim t As DataRow
+        Dim dr As DataRow
 
         ' When SetupCheck rejects the record's type, the mapping for type "04" is used instead.
         If SetupCheck(tsnR.Saup, "2", Field, tsnR.Weibgu, tsnR.Yuh) Then
@@ -470,42 +470,42 @@ Partial Public Class frmAcctInterface
             ' separately and gets its own lookup.
             iSeq = MaxSeqSeek(cocd, tsnR.SnYmd)
 
-            For Each t In myTable.Rows
+            For Each dr In myTable.Rows
                 System.Windows.Forms.Application.DoEvents()
                 acRecordClear(tacR)
                 tacR.cocd = cocd
                 tacR.Indt = tsnR.SnYmd
                 tacR.InSq = iSeq
-                tacR.LnSq = t("ac_num")
+                tacR.LnSq = dr("ac_num")
                 tacR.divCd = divCd
-                tacR.drcr = Trim(t("ac_drcr") & "")
-                tacR.Acctcd = Trim(t("ac_code") & "")
+                tacR.drcr = Trim(dr("ac_drcr") & "")
+                tacR.Acctcd = Trim(dr("ac_code") & "")
                 ' ac_minus "-" flips the amount's sign, so 15000 gives -15000 and a refund's -30000
                 ' gives 30000. Any other prefix keeps Amt as it is, and CtAm copies the result.
-                tacR.Amount = IIf(Trim(t("ac_minus") & "") = "-", -Amt, Amt)
+                tacR.Amount = IIf(Trim(dr("ac_minus") & "") = "-", -Amt, Amt)
                 tacR.CtAm = tacR.Amount
 
                 ' With no fixed trading-partner code, the patient's chart and name act as the
                 ' partner.
-                If Trim(t("ac_trcode") & "") = "" Then
+                If Trim(dr("ac_trcode") & "") = "" Then
                     tacR.TrCd = tsnR.Chart
                     tacR.TrNm = tsnR.Suname
                 Else
-                    tacR.TrCd = Trim(t("ac_trcode") & "")
+                    tacR.TrCd = Trim(dr("ac_trcode") & "")
                     tacR.TrNm = ""
 
                 End If
 
                 ' The fixed comment5 text seeds Remark1. comment1 to comment4 are then applied in
                 ' column order, each given Remark1.
-                If Trim(t("ac_comment5") & "") <> "" Then
-                    tacR.Remark1 = Trim(t("ac_comment5") & "")
+                If Trim(dr("ac_comment5") & "") <> "" Then
+                    tacR.Remark1 = Trim(dr("ac_comment5") & "")
                 End If
 
-                snRemarkMake(Trim(t("ac_comment1") & ""), tacR.Remark1, tsnR)
-                snRemarkMake(Trim(t("ac_comment2") & ""), tacR.Remark1, tsnR)
-                snRemarkMake(Trim(t("ac_comment3") & ""), tacR.Remark1, tsnR)
-                snRemarkMake(Trim(t("ac_comment4") & ""), tacR.Remark1, tsnR)
+                snRemarkMake(Trim(dr("ac_comment1") & ""), tacR.Remark1, tsnR)
+                snRemarkMake(Trim(dr("ac_comment2") & ""), tacR.Remark1, tsnR)
+                snRemarkMake(Trim(dr("ac_comment3") & ""), tacR.Remark1, tsnR)
+                snRemarkMake(Trim(dr("ac_comment4") & ""), tacR.Remark1, tsnR)
 
                 tacR.Remark2 = ""
 
@@ -513,10 +513,10 @@ Partial Public Class frmAcctInterface
                 Call KitaCodeSearch(cocd, tacR.Acctcd, tacR.Ccode, tacR.Dcode, tacR.PCode, tacR.Lcode, tacR.mCode)
 
                 '적요
-                tacR.Docu = Hanbag & Weib & " 수납" & Doc
+                tacR.Docu = Hanbang & Weib & " 수납" & Doc
 
                 '부서코드
-                tacR.Dept = IIf(Trim(t("ac_dept") & "") = "A", YuhyungDeptSearch(tsnR.Saup, 2, Field, tsnR.Weibgu, tsnR.Yuh, tacR.drcr, tacR.LnSq), Trim(t("ac_dept") & ""))
+                tacR.Dept = IIf(Trim(dr("ac_dept") & "") = "A", YuhyungDeptSearch(tsnR.Saup, 2, Field, tsnR.Weibgu, tsnR.Yuh, tacR.drcr, tacR.LnSq), Trim(dr("ac_dept") & ""))
                 If CDbl(Field) = 6 Then
                     tacR.Dept = ChungguDept(cocd, tsnR.Fymd)
                 End If
@@ -526,7 +526,7 @@ Partial Public Class frmAcctInterface
                 tacR.LogicCde = "1"
 
                 AccountInsert(tacR)
-            Next t
+            Next dr
 
         End If
         myTable = Nothing

@@ -11,7 +11,7 @@ Partial Class frmAcctInterface
     Friend WithEvents ItemPanel4 As DevComponents.DotNetBar.ItemPanel
     Friend WithEvents btnBase As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents btnSave_setup As DevComponents.DotNetBar.ButtonItem
-    Friend WithEvents btnDel_steup As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents btnDel_setup As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents LabelX8 As DevComponents.DotNetBar.LabelX
     Friend WithEvents LabelX9 As DevComponents.DotNetBar.LabelX
     Friend WithEvents pnlSn As DevComponents.DotNetBar.PanelEx

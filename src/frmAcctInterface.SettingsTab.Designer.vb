@@ -378,7 +378,7 @@ Partial Class frmAcctInterface
         Me.ItemPanel4.ContainerControlProcessDialogKey = True
         Me.ItemPanel4.Dock = System.Windows.Forms.DockStyle.Right
         Me.ItemPanel4.DragDropSupport = True
-        Me.ItemPanel4.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnBase, Me.btnSave_setup, Me.btnDel_steup})
+        Me.ItemPanel4.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnBase, Me.btnSave_setup, Me.btnDel_setup})
         Me.ItemPanel4.LicenseKey = "F962CEC7-CD8F-4911-A9E9-CAB39962FC1F"
         Me.ItemPanel4.Location = New System.Drawing.Point(833, 0)
         Me.ItemPanel4.Name = "ItemPanel4"
@@ -400,12 +400,12 @@ Partial Class frmAcctInterface
         Me.btnSave_setup.Symbol = ChrW(&HF0C7)
         Me.btnSave_setup.Text = "저장"
         '
-        'btnDel_steup
+        'btnDel_setup
         '
-        Me.btnDel_steup.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
-        Me.btnDel_steup.Name = "btnDel_steup"
-        Me.btnDel_steup.Symbol = ChrW(&HF014)
-        Me.btnDel_steup.Text = "삭제"
+        Me.btnDel_setup.ButtonStyle = DevComponents.DotNetBar.eButtonStyle.ImageAndText
+        Me.btnDel_setup.Name = "btnDel_setup"
+        Me.btnDel_setup.Symbol = ChrW(&HF014)
+        Me.btnDel_setup.Text = "삭제"
         '
         'LabelX8
         '

@@ -219,7 +219,7 @@ Public Class BigupTests
                                seen.Add(list(f))
                                seen.Add(f.lblys.Text & "/" & f.cmbdept1.SelectedIndex)
                                Raise(f.sprBigupList, "CellDoubleClick", f.sprBigupList, New FarPoint.Win.Spread.CellClickEventArgs(MouseButtons.Left, 2, 0, False, False))
-                               Raise(f.btnDel_steup, "Click", f.btnDel_steup, EventArgs.Empty)
+                               Raise(f.btnDel_setup, "Click", f.btnDel_setup, EventArgs.Empty)
                                seen.Add(list(f))
                            End Sub)
         Assert.Empty(said)

@@ -83,7 +83,7 @@ Public Class SettingsTests
         RunMain(Sub(f)
                     Category(f, "3")
                     DoubleClick(f.sprAcct, 0)
-                    Press(f.btnDel_steup)
+                    Press(f.btnDel_setup)
                     list = Lines(f.sprAcct, 0, 1, 2, 3)
                 End Sub)
         Assert.Equal({"1|gi_bon|10300|1|07|3|1||||||1|0|0|0||1|1",
