@@ -107,7 +107,7 @@ Public Class frmAcctBigup
 
     Private Sub txtSearch_KeyDown(sender As Object, e As KeyEventArgs) Handles txtCode.KeyDown, txtMyung.KeyDown
         If e.KeyCode = Keys.Enter Then
-            Select Case sender.Name.ToString.ToUpper
+            Select Case sender.Name.ToUpper
                 Case "TXTCODE"
                     txtCode.Text = NumFormat(txtCode.Text)
                     ListLoad(txtCode.Text)

@@ -26,7 +26,7 @@ Partial Public Class frmAcctInterface
         Dim dt As DataTable = Nothing
 
         Dim PreYmdYscode As String = ""
-        Dim Ilto As Double = 0
+        Dim preIlto As Double = 0
         Dim preAuto As Double = 0
         Dim jyAuto As Double = 0
         Dim cmdTxt As String = ""
@@ -48,14 +48,14 @@ Partial Public Class frmAcctInterface
 
         If dt.Rows.Count > 0 Then
             For Each dr As DataRow In dt.Rows
-                Dim PrejyYmdYscode As String = Trim(dr.Item("jy_ymd") & "") & Trim(dr.Item("jy_yscode") & "")
-                Dim PrejyIlto As Double = dr.Item("jy_ilto")
+                Dim jyYmdYscode As String = Trim(dr.Item("jy_ymd") & "") & Trim(dr.Item("jy_yscode") & "")
+                Dim jyIlto As Double = dr.Item("jy_ilto")
                 jyAuto = dr.Item("jy_auto")
 
                 ' The first row has no previous key yet, so it is only remembered and never
                 ' updated.
-                If PreYmdYscode <> "" And (PreYmdYscode = PrejyYmdYscode) Then
-                    If PrejyIlto <> Ilto Then
+                If PreYmdYscode <> "" And (PreYmdYscode = jyYmdYscode) Then
+                    If jyIlto <> preIlto Then
                         '첫번째 자료 1 
                         cmdTxt = " UPDATE acctjy" & Strings.Left(jr.Ymd, 4)
                         cmdTxt = cmdTxt & " SET jy_dc = '1' "
@@ -102,8 +102,8 @@ Partial Public Class frmAcctInterface
 
                 ' The remembered key, ilto and auto always move to the current row. A third repeat
                 ' is therefore compared with the second, not the first.
-                PreYmdYscode = PrejyYmdYscode
-                Ilto = PrejyIlto
+                PreYmdYscode = jyYmdYscode
+                preIlto = jyIlto
                 preAuto = jyAuto
             Next dr
         End If
@@ -215,21 +215,21 @@ Partial Public Class frmAcctInterface
             Return False
         End If
 
-        Dim syYmd As Double
+        Dim Ilto As Double
 
         ' Only food lines (hCode "02", mCode starting "9") added with Gubun 2 take their ilto from
         ' the counter. All other lines keep the ilto of 1 set by ysAutoAddinfo.
         If Gubun = 2 And jyR.hCode = "02" And Strings.Left(jyR.mCode, 1) = "9" Then
             '음식은 건건이 한행에 저장
-            tJyAutoSeek(jrR, ysCode, syYmd, jyR.Etc14, TblNM)
+            tJyAutoSeek(jrR, ysCode, Ilto, jyR.Etc14, TblNM)
             ' A result of zero is raised to 1 below, so the stored ilto is never 0.
-            syYmd = syYmd + 1
+            Ilto = Ilto + 1
 
-            If syYmd = 0 Then
-                syYmd = 1
+            If Ilto = 0 Then
+                Ilto = 1
             End If
         Else
-            syYmd = jyR.Ilto
+            Ilto = jyR.Ilto
         End If
 
 
@@ -252,7 +252,7 @@ Partial Public Class frmAcctInterface
         cmdtxt = cmdtxt & "'" & EscapeSqlText(jyR.mCode) & "', "
         cmdtxt = cmdtxt & jyR.Danga & ", "
         cmdtxt = cmdtxt & jyR.Jumsu & ", "
-        cmdtxt = cmdtxt & syYmd & ", "
+        cmdtxt = cmdtxt & Ilto & ", "
         cmdtxt = cmdtxt & " " & jyR.Haesu & ", "
         cmdtxt = cmdtxt & jyR.Chongto & ", "
         cmdtxt = cmdtxt & jyR.hToyak & ", '"
@@ -276,7 +276,7 @@ Partial Public Class frmAcctInterface
     ''' date.
     ''' </summary>
     Private Function ysAutoAddinfo(ByRef jyR As jyRecord) As Boolean
-        Dim MultiDanga As String
+        Dim jkGu As String
 
         Dim Sql As String = " SELECT * FROM ys, jk "
         Sql = Sql & " WHERE ys_code = jk_code "
@@ -302,25 +302,25 @@ Partial Public Class frmAcctInterface
         ' leaves Danga at 0.
         Select Case Trim(jyR.Yuhyung)
             Case "06"
-                MultiDanga = Trim(dt.Rows(0)("jk_bogu") & "")
+                jkGu = Trim(dt.Rows(0)("jk_bogu") & "")
                 jyR.Danga = 0
                 If IsNumeric(Trim(dt.Rows(0)("jk_ildanga") & "")) Then
                     jyR.Danga = CDec(Trim(dt.Rows(0)("jk_ildanga") & ""))
                 End If
             Case "07" '입원만 수가중 조제 수가가 다 틀림
-                MultiDanga = Trim(dt.Rows(0)("jk_jbgu") & "")
+                jkGu = Trim(dt.Rows(0)("jk_jbgu") & "")
                 jyR.Danga = 0
                 If IsNumeric(Trim(dt.Rows(0)("jk_jbdanga") & "")) Then
                     jyR.Danga = CDec(Trim(dt.Rows(0)("jk_jbdanga") & ""))
                 End If
             Case "08" '제1수령
-                MultiDanga = Trim(dt.Rows(0)("jk_sjgu") & "")
+                jkGu = Trim(dt.Rows(0)("jk_sjgu") & "")
                 jyR.Danga = 0
                 If IsNumeric(Trim(dt.Rows(0)("jk_bodanga") & "")) Then
                     jyR.Danga = CDec(Trim(dt.Rows(0)("jk_bodanga") & "")) '수가중 단순 보험수가
                 End If
             Case Else
-                MultiDanga = Trim(dt.Rows(0)("jk_bogu") & "")
+                jkGu = Trim(dt.Rows(0)("jk_bogu") & "")
                 jyR.Danga = 0
                 If IsNumeric(Trim(dt.Rows(0)("jk_bodanga") & "")) Then
                     jyR.Danga = CDec(Trim(dt.Rows(0)("jk_bodanga") & "")) '수가중 단순 보험수가
@@ -329,7 +329,7 @@ Partial Public Class frmAcctInterface
         jyR.Gu = ""
         ' Class values map 1→1, 3→2, 4→3, 5→5 and 6→6. Any other value, including 2, leaves Gu
         ' empty.
-        Select Case Trim(MultiDanga)
+        Select Case Trim(jkGu)
             Case "1"
                 jyR.Gu = "1"
             Case "3"
@@ -359,7 +359,7 @@ Partial Public Class frmAcctInterface
         jyR.Amp = Trim(dt.Rows(0)("ys_amp") & "")
         ' Any value other than "1" or "2" is stored as "0".
         If Trim(jyR.Amp) <> "1" And Trim(jyR.Amp) <> "2" Then
-            jyR.Amp = CStr(0)
+            jyR.Amp = "0"
         End If
         jyR.notJumsu = Trim(dt.Rows(0)("ys_etc4") & "")
         ' This takes the fifth character of ys_etc3, or an empty string if the value is shorter.

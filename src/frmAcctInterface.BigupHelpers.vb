@@ -33,9 +33,9 @@ Partial Public Class frmAcctInterface
     ''' which the caller tests with the same "< 1" rule as ibwonSeek. No stay leaves all outputs "".
     ''' </summary>
     Private Sub Itread(ByVal Chart As String, ByVal Yuhyung As String, ByVal Ymd As String, ByRef ItJinchal As String, ByRef ItYuhyung As String,
-                       ByRef Bscode As String, ByRef ItChkYmd As String, ByRef ItGaehyungYmd As String, ByRef beTax As String)
+                       ByRef Bscode As String, ByRef ItChkYmd As String, ByRef ItGaehyungYmd As String, ByRef ItJabo As String)
         Dim Ibymd As String
-        ItJinchal = "" : ItYuhyung = "" : Bscode = "" : ItChkYmd = "" : ItGaehyungYmd = "" : beTax = ""
+        ItJinchal = "" : ItYuhyung = "" : Bscode = "" : ItChkYmd = "" : ItGaehyungYmd = "" : ItJabo = ""
 
         Dim RS As DataTable = Query(myCon, " SELECT * FROM ich WHERE ch_chart = @p0 AND ch_yuhyung = @p1 AND ch_startymd <= @p2 " &
                                           " AND ( ch_endymd = '' OR ch_endymd >= @p2 ) ORDER BY ch_startymd DESC LIMIT 1 ", "", Chart, Yuhyung, Ymd)
@@ -45,7 +45,7 @@ Partial Public Class frmAcctInterface
             ItYuhyung = Trim(.Item("ch_yuhyung") & "")
             ItChkYmd = Trim(.Item("ch_startymd") & "")
             If ItChkYmd <> Ibymd Then ItGaehyungYmd = ItChkYmd
-            beTax = Trim(.Item("ch_jabo") & "")
+            ItJabo = Trim(.Item("ch_jabo") & "")
             ' The route and the bed are both read from the bed history as of Ymd.
             ItJinchal = ibwonJinchalSeek(Chart, Ibymd, Ymd)
             Bscode = BsSeek(Ymd, CDbl(.Item("ch_auto")), Ibymd, ItJinchal)
@@ -80,16 +80,16 @@ Partial Public Class frmAcctInterface
     ''' <summary>
     ''' Shows the visit's lines that the program added itself (ward charge and meals) from
     ''' acctjy(yyyy), with the same filters as BigupList's item query, tagged "G" so that sending
-    ''' flags them in that table. TopRow and InKumak carry on for the caller; sHoin returns the last
+    ''' flags them in that table. TopRow and InKumak carry on for the caller; LastKey returns the last
     ''' key shown, or "" when nothing was shown.
     ''' </summary>
-    Private Sub JyAutoaddsearch(ByVal jrR As jrRecord, ByVal InChart As String, ByVal bKey As String, ByRef sHoin As String,
-                                ByRef TopRow As Integer, ByRef InKumak As Double, ByVal InDbName As String)
+    Private Sub JyAutoaddsearch(ByVal jrR As jrRecord, ByVal aKey As String, ByVal bKey As String, ByRef LastKey As String,
+                                ByRef TopRow As Integer, ByRef InKumak As Double, ByVal ysTbl As String)
         Dim SQL As String
-        sHoin = ""
+        LastKey = ""
         SQL = " SELECT a.*, b.ys_hmcode, b.ys_acctdept, b.ys_acctmyung, b.ys_yakgu, b.ys_amp, " &
-              If(InDbName = "hys", "b.ys_notjumsu AS ys_etc4", "b.ys_etc4") & ", Mid(b.ys_etc3, 5, 1) as formula "
-        SQL = SQL & " FROM acctjy" & Strings.Left(jrR.Ymd, 4) & " a, " & InDbName & " b "
+              If(ysTbl = "hys", "b.ys_notjumsu AS ys_etc4", "b.ys_etc4") & ", Mid(b.ys_etc3, 5, 1) as formula "
+        SQL = SQL & " FROM acctjy" & Strings.Left(jrR.Ymd, 4) & " a, " & ysTbl & " b "
         SQL = SQL & " WHERE a.jy_yscode = b.ys_code AND a.jy_jrauto = @p0 AND a.jy_saup = @p1 AND a.jy_ymd = @p2 AND a.jy_chart = @p3 "
         SQL = SQL & " AND a.jy_gu in (1,2,3) AND NOT(Left(b.ys_hmcode,2) in ('03','04') AND b.ys_yakgu > 2 AND a.jy_wecode = '') "
         If chkNotSend_bigup.CheckState = CheckState.Checked Then SQL = SQL & " AND a.jy_etc14 <> 'Y' "
@@ -100,12 +100,12 @@ Partial Public Class frmAcctInterface
             Dim jyR As jyRecord = jyReadFromRs(R)
             bKey = jyR.Ymd & jyR.Chart
             ' Same daily subtotal rule as BigupList.
-            If InChart <> "" And Strings.Left(InChart, 8) <> Strings.Left(bKey, 8) Then
+            If aKey <> "" And Strings.Left(aKey, 8) <> Strings.Left(bKey, 8) Then
                 Call SumDisplay(sprBigup, "일 계", TopRow, 9, InKumak)
                 TopRow += 1 : InKumak = 0
             End If
-            Call JyDisplay(jyR, InChart, bKey, TopRow, InKumak, "G")
-            InChart = bKey : sHoin = bKey
+            Call JyDisplay(jyR, aKey, bKey, TopRow, InKumak, "G")
+            aKey = bKey : LastKey = bKey
             TopRow += 1
         Next
     End Sub

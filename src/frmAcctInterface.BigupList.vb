@@ -32,33 +32,33 @@ Partial Public Class frmAcctInterface
 
     Private Sub BigupList()
         Dim SQL As String
-        Dim DbPrefix As String = "", InDbName As String = "", InCode As String, bKey As String = "", SearchMonth As String, LastMonth As String
-        Dim ThisMonth As Double, ThisYear As Double
+        Dim DbPrefix As String = "", ysTbl As String = "", Saup As String, bKey As String = "", FromYmd As String, ToYmd As String
+        Dim StartMonth As Double, ThisMonth As Double
         Dim RS, RS2 As DataTable
         Dim TempDBTbl As String
         '----------------------------------
-        Dim dYmd As String = ""
+        Dim Bscode As String = ""
         '
         Dim jrR As jrRecord
         '-------------------------
         Dim jyR As jyRecord
 
-        Dim aYmd As String, bYmd As String, sHoin As String = "", ItYuhyung As String = ""
-        Dim ItJinchal As String = "", ItGaehyungYmd As String = "", ItChkYmd As String = "", beTax As String = ""
-        Dim InChart As String = "", TopRow As Integer, InKumak As Double
+        Dim aYmd As String, bYmd As String, LastKey As String = "", ItYuhyung As String = ""
+        Dim ItJinchal As String = "", ItGaehyungYmd As String = "", ItChkYmd As String = "", ItJabo As String = ""
+        Dim aKey As String = "", TopRow As Integer, InKumak As Double
         '--
-        InCode = cmbsaup_bigup.SelectedValue
-        Call SetupRead(InCode)
-        Call SaupDBNameSearch(InCode, InDbName, "", DbPrefix)
-        Dim isNotJumsu As Boolean = If(UCase(WKSREC(InCode).kSetup11) = "Y", True, False)
+        Saup = cmbsaup_bigup.SelectedValue
+        Call SetupRead(Saup)
+        Call SaupDBNameSearch(Saup, ysTbl, "", DbPrefix)
+        Dim isNotJumsu As Boolean = UCase(WKSREC(Saup).kSetup11) = "Y"
         ' The dates alone, without a time of day, as 8-digit yyyymmdd that sorts and compares as
         ' text.
         aYmd = Format(dtpSYmd_bigup.Value, "yyyyMMdd")
         bYmd = Format(dtpEYmd_bigup.Value, "yyyyMMdd")
         '
-        ThisMonth = Strings.Left(aYmd, 6)
-        SearchMonth = aYmd
-        LastMonth = bYmd
+        StartMonth = Strings.Left(aYmd, 6)
+        FromYmd = aYmd
+        ToYmd = bYmd
         '
         With sprBigup.Sheets(0)
             If .RowCount > 0 Then
@@ -76,14 +76,14 @@ Partial Public Class frmAcctInterface
         '
         Call TempTblJyCreate("test." & TempDBTbl, True)
         '
-        For ThisYear = ThisMonth To Strings.Left(bYmd, 6)
-            ' ThisYear steps by 1 through yyyymm numbers. A range that crosses a year passes
+        For ThisMonth = StartMonth To Strings.Left(bYmd, 6)
+            ' ThisMonth steps by 1 through yyyymm numbers. A range that crosses a year passes
             ' values ending 13 to 99 and then 00, and these are skipped here. For example, from
             ' month 11 to month 02 of the next year, only months 11, 12, 01 and 02 are read.
-            If Val(Strings.Right(ThisYear, 2)) < 1 Or Val(Strings.Right(ThisYear, 2)) > 12 Then Continue For
+            If Val(Strings.Right(ThisMonth, 2)) < 1 Or Val(Strings.Right(ThisMonth, 2)) > 12 Then Continue For
             ' A missing yearly acctjy table is created before that month is read.
-            If Not TableExist(myCon, "", WSREC.DBDir, "acctjy" & Strings.Left(ThisYear, 4)) Then
-                Call TempTblJyCreate("acctjy" & Strings.Left(ThisYear, 4), False)
+            If Not TableExist(myCon, "", WSREC.DBDir, "acctjy" & Strings.Left(ThisMonth, 4)) Then
+                Call TempTblJyCreate("acctjy" & Strings.Left(ThisMonth, 4), False)
             End If
 
 
@@ -91,22 +91,22 @@ Partial Public Class frmAcctInterface
             ' chosen start day and later months start at day 01. Each month ends at day 31, a text
             ' bound that covers every month length, except the last, which ends at the chosen end
             ' day. A single-month range keeps the start and end days set above.
-            If ThisMonth <> Strings.Left(bYmd, 6) Then
-                SearchMonth = If(ThisYear = ThisMonth, aYmd, ThisYear & "01")
-                LastMonth = ThisYear & "31"
+            If StartMonth <> Strings.Left(bYmd, 6) Then
+                FromYmd = If(ThisMonth = StartMonth, aYmd, ThisMonth & "01")
+                ToYmd = ThisMonth & "31"
                 '
-                If ThisYear = Strings.Left(bYmd, 6) Then
-                    SearchMonth = Strings.Left(bYmd, 6) & "01"
-                    LastMonth = bYmd
+                If ThisMonth = Strings.Left(bYmd, 6) Then
+                    FromYmd = Strings.Left(bYmd, 6) & "01"
+                    ToYmd = bYmd
                 End If
             End If
             '-------------------------
-            InChart = ""
+            aKey = ""
             ' Visits and items live in one table per month, and both table names come from
-            ' SearchMonth.
-            SQL = " SELECT * FROM " & DbPrefix & InCode & ".jr" & Strings.Left(SearchMonth, 6)
-            SQL = SQL & " WHERE jr_ymd >= '" & SearchMonth & "' "
-            SQL = SQL & " AND jr_ymd <= '" & LastMonth & "' "
+            ' FromYmd.
+            SQL = " SELECT * FROM " & DbPrefix & Saup & ".jr" & Strings.Left(FromYmd, 6)
+            SQL = SQL & " WHERE jr_ymd >= '" & FromYmd & "' "
+            SQL = SQL & " AND jr_ymd <= '" & ToYmd & "' "
             If chkAll.CheckState = CheckState.Unchecked Then
                 SQL = SQL & " AND jr_chart = '" & MySqlHelper.EscapeString(txtChart.Text) & "' "
             End If
@@ -132,29 +132,29 @@ Partial Public Class frmAcctInterface
                     jrR = jrReadFromRs(R)
                     '------------------ 원장에서 -> 원내소득자집계표
                     If Trim(jrR.Weibgu) = "1" Then
-                        Call Itread(jrR.Chart, jrR.Yuhyung, jrR.Ymd, ItJinchal, ItYuhyung, dYmd, ItChkYmd, ItGaehyungYmd, beTax)
-                        If Trim(beTax) < "1" Then
+                        Call Itread(jrR.Chart, jrR.Yuhyung, jrR.Ymd, ItJinchal, ItYuhyung, Bscode, ItChkYmd, ItGaehyungYmd, ItJabo)
+                        If Trim(ItJabo) < "1" Then
                             If UCase(Setup202) = "Y" And Trim(jrR.Ymd) >= Trim(Setup203) Then Call eatToTmp(jrR)
                             If UCase(Setup208) = "Y" And Trim(jrR.Ymd) >= Trim(Setup209) And jrR.Jinchal = ItJinchal Then
                                 If Not (Trim(jrR.Ymd) = Trim(ItChkYmd) And Trim(ItGaehyungYmd) <> "") Then
-                                    Call bigupIbwonAutoAdd(jrR, dYmd)
+                                    Call bigupIbwonAutoAdd(jrR, Bscode)
                                 End If
                             End If
                         End If
                     End If
                     '------------------
-                    Call JyAutoaddsearch(jrR, InChart, bKey, sHoin, TopRow, InKumak, InDbName)
-                    ' A non-empty sHoin that differs replaces the previous key, so the next item
+                    Call JyAutoaddsearch(jrR, aKey, bKey, LastKey, TopRow, InKumak, ysTbl)
+                    ' A non-empty LastKey that differs replaces the previous key, so the next item
                     ' is compared against it.
-                    If sHoin <> InChart And sHoin <> "" Then
-                        InChart = sHoin
+                    If LastKey <> aKey And LastKey <> "" Then
+                        aKey = LastKey
                     End If
                     '--
                     SQL = " SELECT a.*, b.ys_hmcode, b.ys_acctdept, b.ys_acctmyung, " &
                         " b.ys_yakgu, b.ys_amp, " & If(isNotJumsu, "b.ys_notjumsu AS ys_etc4", "b.ys_etc4") & ", Mid(b.ys_etc3, 5, 1) as formula  "
                     ' With the flag set, ys_notjumsu is read under the name ys_etc4, so the row
                     ' reader sees the same column either way.
-                    SQL = SQL & " FROM " & DbPrefix & InCode & ".jy" & Strings.Left(SearchMonth, 6) & " a, " & InDbName & " b "
+                    SQL = SQL & " FROM " & DbPrefix & Saup & ".jy" & Strings.Left(FromYmd, 6) & " a, " & ysTbl & " b "
                     SQL = SQL & " WHERE a.jy_yscode = b.ys_code "
                     SQL = SQL & " And a.jy_jrauto = " & R("jr_auto") & " "
                     SQL = SQL & " And a.jy_saup = '" & MySqlHelper.EscapeString(jrR.Saup) & "' "
@@ -181,16 +181,16 @@ Partial Public Class frmAcctInterface
                             ' The first 8 characters of the key are the visit date. When the date
                             ' changes, the finished day's subtotal takes this row and the item
                             ' moves one row down.
-                            If InChart <> "" And Strings.Left(InChart, 8) <> Strings.Left(bKey, 8) Then
+                            If aKey <> "" And Strings.Left(aKey, 8) <> Strings.Left(bKey, 8) Then
                                 Call SumDisplay(sprBigup, "일 계", TopRow, 9, InKumak)
                                 TopRow += 1 : InKumak = 0
-                                Call JyDisplay(jyR, InChart, bKey, TopRow, InKumak)
+                                Call JyDisplay(jyR, aKey, bKey, TopRow, InKumak)
                             Else
-                                Call JyDisplay(jyR, InChart, bKey, TopRow, InKumak)
+                                Call JyDisplay(jyR, aKey, bKey, TopRow, InKumak)
                             End If
                             ' Keeping the previous key lets JyDisplay print date, chart, name and
                             ' visit type only on a visit's first item.
-                            InChart = bKey
+                            aKey = bKey
                             bKey = ""
                             TopRow += 1
                         Next r2
@@ -272,7 +272,6 @@ Partial Public Class frmAcctInterface
         Dim RtnStr As String = ""
         Dim RS As DataTable, SQL As String
         '----------------------------------
-        RtnStr = ""
         '--
         SQL = " SELECT * FROM br "
         ' Matches br codes with prefix 09 whose remainder equals Kiho. Returns the first match's

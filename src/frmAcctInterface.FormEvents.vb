@@ -74,10 +74,9 @@ Partial Public Class frmAcctInterface
                         ' Cym is the last 6 characters of Tbl, so "abc123456" gives "123456".
                         recGi.Cym = Microsoft.VisualBasic.Right(recGi.Tbl, 6)
 
-                        ' The row is sent first and then updated. giUpdate receives recGi in extra
-                        ' parentheses, so a ByRef parameter there cannot write back into recGi.
+                        ' The row is sent first and then updated.
                         giRSend(recGi)
-                        giUpdate((recGi))
+                        giUpdate(recGi)
                     End If
                 End If
             Next
@@ -328,12 +327,12 @@ Partial Public Class frmAcctInterface
 
     Private Sub sprBigupList_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles sprBigupList.CellDoubleClick
         With sprBigupList.Sheets(0)
-            Dim Sdong As String = .Cells(e.Row, 0).Value
+            Dim ysCode As String = .Cells(e.Row, 0).Value
             Dim Sname As String = .Cells(e.Row, 1).Value
             Dim Dept1 As String = .Cells(e.Row, 2).Value
 
             ' The code is padded to 20 characters before the name.
-            lblys.Text = Sdong & Space(20 - Len(Sdong)) & Sname
+            lblys.Text = ysCode & Space(20 - Len(ysCode)) & Sname
             cmbdept1.SelectedValue = Dept1
 
             txtCode.Visible = False
@@ -382,7 +381,7 @@ Partial Public Class frmAcctInterface
 
         If e.KeyCode = Keys.Enter Then
             ' The two search boxes share this handler and are told apart by control name.
-            Select Case sender.Name.ToString().ToUpper
+            Select Case sender.Name.ToUpper
                 Case "TXTCODE"
                     txtCode.Text = NumFormat(txtCode.Text)
                     Call SpreadSeek(sprBigupList, 0, txtCode.Text)

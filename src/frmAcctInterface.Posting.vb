@@ -18,7 +18,7 @@ Partial Public Class frmAcctInterface
 
         Dim tCoCd As String = CoCdSearch(Replace(WKSREC(biR.Saup).SaupNo, "-", ""))
         Dim tDivCd As String = DivCdSearch(Replace(WKSREC(biR.Saup).SaupNo, "-", ""))
-        Dim tMethod As String = IIf(biR.Weibgu = "1", "입원", "외래")
+        Dim tWeib As String = IIf(biR.Weibgu = "1", "입원", "외래")
         Dim TYuh As String
 
         Dim Query As String
@@ -93,12 +93,12 @@ Partial Public Class frmAcctInterface
                 Acct.Remark2 = ""
 
                 KitaCodeSearch(tCoCd, Acct.Acctcd, Acct.Ccode, Acct.Dcode, Acct.PCode, Acct.Lcode, Acct.mCode)
-                Acct.Docu = tMethod & " 비급여(발생일 기준)"
+                Acct.Docu = tWeib & " 비급여(발생일 기준)"
 
                 ' "A" means the department is looked up in acctbase. Any other value uses the
                 ' record's own Dept, not the rule's ac_dept.
                 Acct.Dept = IIf(Trim(dr("ac_dept") & "") = "A", YuhyungDeptSearch(biR.Saup, 2, "", biR.Weibgu, biR.Yuh, Acct.drcr, Acct.LnSq), biR.Dept)
-                Acct.LogicCde = "1"
+                Acct.LogicCd = "1"
                 AccountInsert(Acct)
 
             Next
@@ -119,7 +119,7 @@ Partial Public Class frmAcctInterface
 
         Dim tCoCd As String = CoCdSearch(Replace(WKSREC(giR.Saup).SaupNo, "-", ""))
         Dim tDivCd As String = DivCdSearch(Replace(WKSREC(giR.Saup).SaupNo, "-", ""))
-        Dim tMethod As String = IIf(giR.Weibgu = "1", "입원", "외래")
+        Dim tWeib As String = IIf(giR.Weibgu = "1", "입원", "외래")
         Dim tHanbang As String = IIf(WKSREC(giR.Saup).kSetup11 = "Y", "한방", "")
         Dim tYuhm As String
         If giR.Yuh = "05" Then
@@ -199,7 +199,7 @@ Partial Public Class frmAcctInterface
 
             ' There is no Case 5, so at i = 5 tField, tAmt and mRemark still hold the previous
             ' step's values; this guard keeps them from being posted a second time.
-            If i <> 5 Then giRSendSub(giR, tCoCd, tDivCd, tField, tMethod, tYuhm, tHanbang, tAmt, mRemark)
+            If i <> 5 Then giRSendSub(giR, tCoCd, tDivCd, tField, tWeib, tYuhm, tHanbang, tAmt, mRemark)
         Next
 
     End Sub
@@ -288,7 +288,7 @@ Partial Public Class frmAcctInterface
                 ' Both a blank ac_dept and an "A" lookup that finds nothing fall back to the
                 ' claim-month department.
                 If Acct.Dept = "" Then Acct.Dept = ChungguDept(cocd, tgiR.Cym)
-                Acct.LogicCde = "1"
+                Acct.LogicCd = "1"
                 AccountInsert(Acct)
 
             Next
@@ -383,10 +383,10 @@ Partial Public Class frmAcctInterface
     ''' Returns the next in_sq for the company and date. ISNULL makes a day with no rows return 1,
     ''' and existing sequences 1, 2 and 5 give 6.
     ''' </summary>
-    Private Function MaxSeqSeek(ByVal cocd As String, ByVal SnYmd As String) As Double
+    Private Function MaxSeqSeek(ByVal cocd As String, ByVal Indt As String) As Double
         Dim Query As String = " SELECT ISNULL(MAX(in_sq), 0) as maxSeq FROM autodocu_simple "
         Query = Query & " WHERE co_cd = '" & MsSqlText(cocd) & "' "
-        Query = Query & " AND in_dt = '" & MsSqlText(SnYmd) & "' "
+        Query = Query & " AND in_dt = '" & MsSqlText(Indt) & "' "
 
         Dim dt As DataTable = modCommon.MSSQL_SELECT(msCon, Query, "")
         If dt.Rows.Count > 0 Then
@@ -503,17 +503,17 @@ Partial Public Class frmAcctInterface
     Private Sub bigupUpdate(ByVal tbiR As modAcctInterface.BigupRecord)
         Dim Query As String
         Dim tsaup As String = CType(cmbsaup_bigup.SelectedValue, String)
-        Dim DbName As String
-        Dim mConStr As String = ""
-        Dim Saup As String = ""
+        Dim DbPrefix As String
+        Dim ysTbl As String = ""
+        Dim jkTbl As String = ""
 
-        SaupDBNameSearch(tsaup, mConStr, Saup, DbName)
+        SaupDBNameSearch(tsaup, ysTbl, jkTbl, DbPrefix)
         ' Gaesan "G" rows live in the yearly acctjy table. Others live in the monthly jy table of
         ' the database for the business chosen in cmbsaup_bigup.
         If tbiR.Gaesan = "G" Then
             Query = " UPDATE acctjy" & Microsoft.VisualBasic.Left(tbiR.Ymd, 4)
         Else
-            Query = " UPDATE " & DbName & tsaup & ".jy" & Microsoft.VisualBasic.Left(tbiR.Ymd, 6)
+            Query = " UPDATE " & DbPrefix & tsaup & ".jy" & Microsoft.VisualBasic.Left(tbiR.Ymd, 6)
         End If
         Query = Query & " SET jy_etc14 = 'Y' "
         Query = Query & " WHERE jy_auto = " & tbiR.Auto & " "
@@ -557,7 +557,7 @@ Partial Public Class frmAcctInterface
         Query = Query & " '" & MsSqlText(tacR.cocd) & "', '" & MsSqlText(tacR.Indt) & "', " & tacR.InSq & ",  " & tacR.LnSq & ", '" & MsSqlText(tacR.divCd) & "', "
         Query = Query & " '" & MsSqlText(tacR.drcr) & "', '" & MsSqlText(tacR.Acctcd) & "', " & tacR.Amount & ", '" & MsSqlText(tacR.Remark1) & "', '" & MsSqlText(tacR.Remark2) & "', '" & MsSqlText(tacR.Ccode) & "', "
         Query = Query & " '" & MsSqlText(tacR.Dept) & "', '" & MsSqlText(tacR.Dcode) & "', '" & MsSqlText(tacR.PCode) & "', " & tacR.CtAm & ", '" & MsSqlText(tacR.Docu) & "','" & MsSqlText(tacR.TrNm) & "', "
-        Query = Query & " '" & MsSqlText(tacR.TrCd) & "', '" & MsSqlText(tacR.Lcode) & "', '" & MsSqlText(tacR.mCode) & "', '" & MsSqlText(tacR.LogicCde) & "' ) "
+        Query = Query & " '" & MsSqlText(tacR.TrCd) & "', '" & MsSqlText(tacR.Lcode) & "', '" & MsSqlText(tacR.mCode) & "', '" & MsSqlText(tacR.LogicCd) & "' ) "
         modCommon.MSSQL_EXECUTE(msCon, Query, "")
 
     End Sub

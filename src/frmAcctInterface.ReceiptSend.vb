@@ -339,7 +339,7 @@ Partial Public Class frmAcctInterface
         tacR.Dept = ""
         tacR.TrNm = ""
         tacR.TrCd = ""
-        tacR.LogicCde = ""
+        tacR.LogicCd = ""
     End Sub
 
     ''' <summary>
@@ -523,7 +523,7 @@ Partial Public Class frmAcctInterface
 
                 ' Payment entries always carry logic code "1", whatever cmblogic holds in the
                 ' setup form.
-                tacR.LogicCde = "1"
+                tacR.LogicCd = "1"
 
                 AccountInsert(tacR)
             Next dr

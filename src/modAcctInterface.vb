@@ -526,7 +526,7 @@ Module modAcctInterface
         Dim Dept As String
         Dim TrNm As String
         Dim TrCd As String
-        Dim LogicCde As String
+        Dim LogicCd As String
     End Structure
 
     Public Structure BigupRecord
