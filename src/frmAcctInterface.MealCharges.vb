@@ -20,7 +20,7 @@ Partial Public Class frmAcctInterface
     Private Function tJyAutoSeek(ByVal jrR As jrRecord, ByVal ysCode As String, ByRef Ilto As Double, _
                                ByRef Etc14 As String, ByVal TmpTbl As String) As Double
         Dim iQry As String, iRs As DataTable
-        Dim IntJyAuto As Double
+        Dim jyAuto As Double
 
         iQry = " SELECT jy_auto, jy_ilto, jy_etc14 FROM " & TmpTbl
         iQry = iQry + " WHERE jy_jrauto = " & jrR.Auto & " "
@@ -30,16 +30,16 @@ Partial Public Class frmAcctInterface
 
         iRs = modCommon.My_SELECT(myCon, iQry, "")
         If iRs.Rows.Count > 0 Then
-            IntJyAuto = iRs.Rows(0).Item("jy_auto")
+            jyAuto = iRs.Rows(0).Item("jy_auto")
             Ilto = iRs.Rows(0).Item("jy_ilto")
             Etc14 = Trim(iRs.Rows(0).Item("jy_etc14") & "")
         Else
-            IntJyAuto = 0
+            jyAuto = 0
             Ilto = 0
             Etc14 = ""
         End If
         iRs = Nothing
-        Return IntJyAuto
+        Return jyAuto
     End Function
     ''' <summary>
     ''' Adds the base code, then the meal-subsidy or therapist codes. Returns False only when the
@@ -51,9 +51,8 @@ Partial Public Class frmAcctInterface
                               ) As Boolean
         '       bSelect : 선택메뉴 추가지급(Modal일때 넘어온 것)
         Dim jyR As New jyRecord
-        Dim bFound As Boolean
         Dim jyTmpTable As String
-        Dim strOrz As String
+        Dim cmdtxt As String
         Dim esc As Func(Of String, String) = Function(s As String) MySqlHelper.EscapeString(s & "")
 
         jyTmpTable = "test.acctjy" + modCommon.COMNAME
@@ -97,18 +96,16 @@ Partial Public Class frmAcctInterface
             Else
                 '       가감산정관련
                 '       지원처별 반환금여부 확인
-                bFound = foodGasanCheck(jyR, Fsf, bSelect)
-
-                If bFound = True Then
+                If foodGasanCheck(jyR, Fsf, bSelect) = True Then
                     ' The VALUES list has no column names, so its order must match the temp
                     ' table's column order exactly. REPLACE deletes any row with the same key
                     ' before inserting.
-                    strOrz = " REPLACE INTO " & jyTmpTable & " VALUES ( "
-                    strOrz = strOrz & " " & jyR.Auto & ", " & jyR.jrAuto & ", '" & esc(jyR.Saup) & "', '" & esc(jyR.Weibgu) & "', '" & esc(jyR.Chart) & "', '" & esc(jyR.Yuhyung) & "', '" & esc(jyR.Jinchal) & "', '" & esc(jyR.Ymd) & "', " & jyR.Dup & ", "
-                    strOrz = strOrz & " '" & esc(jyR.ysCode) & "', '" & esc(jyR.ysMyung) & "', '" & esc(jyR.Gu) & "', '" & esc(jyR.Wecode) & "', '" & esc(jyR.hCode) & "', '" & esc(jyR.mCode) & "', " & jyR.Danga & ", " & jyR.Jumsu & ", " & jyR.Ilto & ", "
-                    strOrz = strOrz & " " & jyR.Haesu & ", " & jyR.Chongto & ", " & jyR.hToyak & ", '" & esc(jyR.Yongbup) & "', '" & esc(jyR.Simya) & "', " & jyR.Kumak & ", '" & esc(jyR.gsChk) & "', '" & esc(jyR.bCode) & "', '" & esc(jyR.jCode) & "', "
-                    strOrz = strOrz & " '" & esc(jyR.Yakgu) & "', '" & esc(jyR.Amp) & "', '" & esc(jyR.notJumsu) & "', '" & esc(jyR.ysFormula) & "', '" & esc(jyR.Etc14) & "', '" & "" & "' ) "
-                    modCommon.My_EXECUTE(myCon, strOrz, "")
+                    cmdtxt = " REPLACE INTO " & jyTmpTable & " VALUES ( "
+                    cmdtxt = cmdtxt & " " & jyR.Auto & ", " & jyR.jrAuto & ", '" & esc(jyR.Saup) & "', '" & esc(jyR.Weibgu) & "', '" & esc(jyR.Chart) & "', '" & esc(jyR.Yuhyung) & "', '" & esc(jyR.Jinchal) & "', '" & esc(jyR.Ymd) & "', " & jyR.Dup & ", "
+                    cmdtxt = cmdtxt & " '" & esc(jyR.ysCode) & "', '" & esc(jyR.ysMyung) & "', '" & esc(jyR.Gu) & "', '" & esc(jyR.Wecode) & "', '" & esc(jyR.hCode) & "', '" & esc(jyR.mCode) & "', " & jyR.Danga & ", " & jyR.Jumsu & ", " & jyR.Ilto & ", "
+                    cmdtxt = cmdtxt & " " & jyR.Haesu & ", " & jyR.Chongto & ", " & jyR.hToyak & ", '" & esc(jyR.Yongbup) & "', '" & esc(jyR.Simya) & "', " & jyR.Kumak & ", '" & esc(jyR.gsChk) & "', '" & esc(jyR.bCode) & "', '" & esc(jyR.jCode) & "', "
+                    cmdtxt = cmdtxt & " '" & esc(jyR.Yakgu) & "', '" & esc(jyR.Amp) & "', '" & esc(jyR.notJumsu) & "', '" & esc(jyR.ysFormula) & "', '" & esc(jyR.Etc14) & "', '" & "" & "' ) "
+                    modCommon.My_EXECUTE(myCon, cmdtxt, "")
                 End If
 
             End If
@@ -220,7 +217,7 @@ Partial Public Class frmAcctInterface
 
         ' Runs whether or not anything qualified, so the caller's jyR is always rewritten. mCode
         ' becomes "95", Auto becomes 0, and Danga and Jumsu take the summed surcharge.
-        jyR.Auto = 0 : jyR.ysCode = jyR.Ycode : jyR.ysMyung = jyR.ysMyung
+        jyR.Auto = 0 : jyR.ysCode = jyR.Ycode
         jyR.mCode = "95" : jyR.Danga = jyJong : jyR.Jumsu = jyR.Danga
         ' For example, Ilto 1 × Chongto 3 × Danga 500 = 1500.
         jyR.Kumak = jyR.Ilto * jyR.Chongto * jyR.Danga
@@ -289,8 +286,8 @@ Partial Public Class frmAcctInterface
     End Function
     Private Function JongblGasan(ByVal Saup As String, ByVal Ymd As String, ByVal yuhyung As String, ByVal Kumak As Double) As Double
         Dim iQry As String, iRs As DataTable, iCode As String
-        Dim dbTable As String, dbName As String
-        dbName = "" : SaupDBNameSearch(Saup, dbName, dbTable, "")
+        Dim jkTbl As String, ysTbl As String
+        ysTbl = "" : SaupDBNameSearch(Saup, ysTbl, jkTbl, "")
 
         ' The rate code depends on the business's KSetup10 and, for "M", on the city flag.
         If UCase(KSetup10) = "M" Then
@@ -303,11 +300,11 @@ Partial Public Class frmAcctInterface
             iCode = "ZZZ91001"
         End If
         Try
-            iQry = " SELECT a.jk_code, a.jk_ymd, a.jk_bodanga, a.jk_jbdanga, a.jk_ildanga FROM " & dbTable & " a "
+            iQry = " SELECT a.jk_code, a.jk_ymd, a.jk_bodanga, a.jk_jbdanga, a.jk_ildanga FROM " & jkTbl & " a "
             iQry = iQry & " WHERE a.jk_code = '" & iCode & "' "
             ' The subquery selects the latest rate dated on or before Ymd, which is the rate in
             ' effect on that date.
-            iQry = iQry & " AND a.jk_ymd = ( SELECT b.jk_ymd FROM " & dbTable & " b WHERE a.jk_code = b.jk_code AND b.jk_ymd <= '" & MySqlHelper.EscapeString(Ymd & "") & "' ORDER BY b.jk_ymd DESC LIMIT 1 ) "
+            iQry = iQry & " AND a.jk_ymd = ( SELECT b.jk_ymd FROM " & jkTbl & " b WHERE a.jk_code = b.jk_code AND b.jk_ymd <= '" & MySqlHelper.EscapeString(Ymd & "") & "' ORDER BY b.jk_ymd DESC LIMIT 1 ) "
             iQry = iQry & " ORDER BY  a.jk_code ASC, a.jk_ymd DESC  "
             iRs = My_SELECT(myCon, iQry, modCommon.WSREC.DBDir)
             ' With no rate row, the amount is returned unchanged.

@@ -18,13 +18,13 @@ Partial Public Class frmAcctInterface
         Dim InYmd As String
         Dim EnYmd As String
         Dim CurYm As String
-        Dim Splek As String
+        Dim jsTbl As String
         Dim SymdSeek As String
         Dim EymdSeek As String
         Dim SYY As Integer
         Dim SMM As Integer
-        Dim Bd_TableYm As String
-        Dim NowTbl As String
+        Dim jkTbl As String
+        Dim ysTbl As String
         Dim sJrDb As String
         Dim Gubun As String
         Dim SCode As String
@@ -83,14 +83,14 @@ Partial Public Class frmAcctInterface
                 End If
             End If
 
-            SaupDBNameSearch(blr.Saup, NowTbl, Bd_TableYm, sJrDb)
-            Splek = sJrDb & blr.Saup & ".js" & Microsoft.VisualBasic.Left(CurYm, 6)
+            SaupDBNameSearch(blr.Saup, ysTbl, jkTbl, sJrDb)
+            jsTbl = sJrDb & blr.Saup & ".js" & Microsoft.VisualBasic.Left(CurYm, 6)
 
             ' Any error while querying this month is logged and resumes at NextYm, so that month
             ' is skipped and the scan continues with the handler armed again.
             On Error GoTo SkipYm
             If TableExist(myCon, "jinryo", sJrDb & blr.Saup, "js" & Microsoft.VisualBasic.Left(CurYm, 6), False) Then
-                Query = " SELECT * FROM " & Splek & " "
+                Query = " SELECT * FROM " & jsTbl & " "
                 Query = Query & " WHERE js_saup = '" & MySqlHelper.EscapeString(blr.Saup & "") & "' "
                 Query = Query & " AND js_weibgu = '1' "
                 Query = Query & " AND js_chart = '" & MySqlHelper.EscapeString(blr.Chart & "") & "' "
@@ -136,7 +136,7 @@ NextYm:
                 SMM = 1
             End If
 
-            CurYm = Format(Val(SYY), "0000") & Format(Val(SMM), "00")
+            CurYm = Format(SYY, "0000") & Format(SMM, "00")
         Loop
 
         ' Returns "Y" when a listed code was found, otherwise "".
@@ -259,9 +259,9 @@ SkipYm:
     End Sub
 
     Private Sub bigupIbwonAutoAdd(ByVal jr As jrRecord, ByVal Bscode As String)
-        Dim Byungsil As String = ""
         Dim ByGubun As String = ""
         Dim IbGubun As String = ""
+        Dim ysCode As String = ""
 
         Dim Jakgu As String
         Dim AcctJy As String
@@ -272,19 +272,17 @@ SkipYm:
 
         ' Records with Toyak = 1 never get an automatic ward charge.
         If Trim(jr.Toyak) <> "1" Then
-            ' Arguments bind by position, so Byungsil receives bs_gubun, ByGubun receives
-            ' bs_yewe and IbGubun receives bs_yscode, whatever the local names suggest.
-            Call ByungsilSeek(Bscode, Byungsil, ByGubun, IbGubun, jr.Ymd)
+            Call ByungsilSeek(Bscode, ByGubun, IbGubun, ysCode, jr.Ymd)
 
             Jakgu = ""
 
-            ' These are string comparisons, so one-character codes "3" to "6" pass the ByGubun
+            ' These are string comparisons, so one-character codes "3" to "6" pass the IbGubun
             ' test, and so would longer codes sorting between "2" and "7".
-            If Trim(Byungsil) > "0" And Trim(IbGubun) <> "" Then
-                Jakgu = Trim(IbGubun)
+            If Trim(ByGubun) > "0" And Trim(ysCode) <> "" Then
+                Jakgu = Trim(ysCode)
 
-            ElseIf Trim(ByGubun) > "2" And Trim(ByGubun) < "7" And Trim(IbGubun) <> "" Then
-                Jakgu = Trim(IbGubun)
+            ElseIf Trim(IbGubun) > "2" And Trim(IbGubun) < "7" And Trim(ysCode) <> "" Then
+                Jakgu = Trim(ysCode)
             End If
 
             Jakgu = NumFormat(Jakgu)
@@ -330,7 +328,7 @@ SkipYm:
     Private Sub ByungsilSeek(ByVal Byungsil As String, _
                              ByRef byGubun As String, _
                              ByRef ibGubun As String, _
-                             ByRef Chaek As String, _
+                             ByRef ysCode As String, _
                              Optional ByVal Ymd As String = "")
 
         Dim Query As String
@@ -346,7 +344,7 @@ SkipYm:
         ' Outputs are cleared first, so no matching ward row leaves all three blank.
         byGubun = ""
         ibGubun = ""
-        Chaek = ""
+        ysCode = ""
 
         Query = " SELECT bs_gubun, bs_yewe, bs_yscode FROM bs "
         Query = Query & " WHERE bs_dong = '" & MySqlHelper.EscapeString(dong & "") & "' "
@@ -361,7 +359,7 @@ SkipYm:
         If mySdr.Rows.Count > 0 Then
             byGubun = Trim(mySdr.Rows(0)("bs_gubun") & "")
             ibGubun = Trim(mySdr.Rows(0)("bs_yewe") & "")
-            Chaek = Trim(mySdr.Rows(0)("bs_yscode") & "")
+            ysCode = Trim(mySdr.Rows(0)("bs_yscode") & "")
         End If
 
         mySdr = Nothing
