@@ -22,26 +22,22 @@ Partial Public Class frmAcctInterface
         Dim giTbl As String
 
         Dim tailStr As String
-        Dim beforeYuhyung As String = ""
+        Dim beforeGiumKey As String = ""
 
         Dim giumKey As String
-        Dim giumCode As String
         Dim chkYh As String
         Dim chkWg As String
 
         Dim GiRow As Integer = 0
 
-        Dim saup As String = CStr(cmbsaup_chunggu.SelectedValue)
-        Dim cymd As String = Replace(dtpYmd_chunggu.Text, "-", "")
-
-        Dim str수진자총액 As Double = 0.0
-        Dim str요양비용총액 As Double = 0.0
-        Dim str본인부담금 As Double = 0.0
-        Dim str청구금액 As Double = 0.0
-        Dim str장애인의료비 As Double = 0.0
-        Dim str지원금 As Double = 0.0
-        Dim str상한초과금 As Double = 0.0
-        Dim str보훈청구액 As Double = 0.0
+        Dim sum수진자총액 As Double = 0.0
+        Dim sum요양비용총액 As Double = 0.0
+        Dim sum본인부담금 As Double = 0.0
+        Dim sum청구금액 As Double = 0.0
+        Dim sum장애인의료비 As Double = 0.0
+        Dim sum지원금 As Double = 0.0
+        Dim sum상한초과금 As Double = 0.0
+        Dim sum보훈청구액 As Double = 0.0
 
         '--------------------------------------------------------------------
         With sprGi.Sheets(0)
@@ -92,7 +88,7 @@ Partial Public Class frmAcctInterface
 
                                         giumKey = chkYh & chkWg
 
-                                        If beforeYuhyung <> giumKey Then
+                                        If beforeGiumKey <> giumKey Then
                                             CellX(sprGi.Sheets(0), GiRow, "유형").Value = yuhyungNameSeek(chkYh)
                                             CellX(sprGi.Sheets(0), GiRow, "차수").Value = tclR.Chasu & " 차"
                                             CellX(sprGi.Sheets(0), GiRow, "외/입").Value = IIf(chkWg = "1", "입원", "외래")
@@ -137,32 +133,32 @@ Partial Public Class frmAcctInterface
                                             CellX(sprGi.Sheets(0), GiRow, 0, GiRow, sprGi.Sheets(0).ColumnCount - 1).BackColor = Color.FromArgb(192, 192, 192)
                                         End If
 
-                                        str수진자총액 = str수진자총액 + Val(Row.Item("gi_schong"))
-                                        str요양비용총액 = str요양비용총액 + Val(Row.Item("gi_chong"))
-                                        str본인부담금 = str본인부담금 + Val(Row.Item("gi_bon"))
-                                        str청구금액 = str청구금액 + Val(Row.Item("gi_chung"))
-                                        str장애인의료비 = str장애인의료비 + Val(Row.Item("gi_jangkikum"))
-                                        str지원금 = str지원금 + Val(Row.Item("gi_jiwon"))
-                                        str상한초과금 = str상한초과금 + Val(Row.Item("gi_daebulkum"))
-                                        str보훈청구액 = str보훈청구액 + Val(Row.Item("gi_bchung"))
+                                        sum수진자총액 = sum수진자총액 + Val(Row.Item("gi_schong"))
+                                        sum요양비용총액 = sum요양비용총액 + Val(Row.Item("gi_chong"))
+                                        sum본인부담금 = sum본인부담금 + Val(Row.Item("gi_bon"))
+                                        sum청구금액 = sum청구금액 + Val(Row.Item("gi_chung"))
+                                        sum장애인의료비 = sum장애인의료비 + Val(Row.Item("gi_jangkikum"))
+                                        sum지원금 = sum지원금 + Val(Row.Item("gi_jiwon"))
+                                        sum상한초과금 = sum상한초과금 + Val(Row.Item("gi_daebulkum"))
+                                        sum보훈청구액 = sum보훈청구액 + Val(Row.Item("gi_bchung"))
 
-                                        beforeYuhyung = giumKey
+                                        beforeGiumKey = giumKey
                                         GiRow = GiRow + 1
 
                                         Bar.Value += 1
                                     Next
 
-                                    SumDisplay(sprGi, "총 계", GiRow, .Columns("수진자총액").Index, str수진자총액,
-                                                                     .Columns("요양비용총액").Index, str요양비용총액,
-                                                                     .Columns("본인부담금").Index, str본인부담금,
-                                                                     .Columns("청구금액").Index, str청구금액,
-                                                                     .Columns("장애인의료비").Index, str장애인의료비,
-                                                                     .Columns("지원금").Index, str지원금,
-                                                                     .Columns("상한초과금").Index, str상한초과금,
-                                                                     .Columns("보훈청구액").Index, str보훈청구액,
+                                    SumDisplay(sprGi, "총 계", GiRow, .Columns("수진자총액").Index, sum수진자총액,
+                                                                     .Columns("요양비용총액").Index, sum요양비용총액,
+                                                                     .Columns("본인부담금").Index, sum본인부담금,
+                                                                     .Columns("청구금액").Index, sum청구금액,
+                                                                     .Columns("장애인의료비").Index, sum장애인의료비,
+                                                                     .Columns("지원금").Index, sum지원금,
+                                                                     .Columns("상한초과금").Index, sum상한초과금,
+                                                                     .Columns("보훈청구액").Index, sum보훈청구액,
                                                                      0, 0)
 
-                                    str수진자총액 = 0 : str요양비용총액 = 0 : str본인부담금 = 0 : str청구금액 = 0 : str장애인의료비 = 0 : str지원금 = 0 : str상한초과금 = 0 : str보훈청구액 = 0
+                                    sum수진자총액 = 0 : sum요양비용총액 = 0 : sum본인부담금 = 0 : sum청구금액 = 0 : sum장애인의료비 = 0 : sum지원금 = 0 : sum상한초과금 = 0 : sum보훈청구액 = 0
 
                                     GiRow = GiRow + 1
                                 End With

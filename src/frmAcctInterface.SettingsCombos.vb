@@ -6,22 +6,22 @@ Partial Public Class frmAcctInterface
     Inherits DevComponents.DotNetBar.OfficeForm
 
     Private Sub giSetting()
-        Dim codeFIELD As New Dictionary(Of String, String)
-        Dim cmb1 As New Dictionary(Of String, String)
-        Dim cmb2 As New Dictionary(Of String, String)
-        Dim cmb3 As New Dictionary(Of String, String)
-        Dim cmb4 As New Dictionary(Of String, String)
+        Dim dicField As New Dictionary(Of String, String)
+        Dim dicCom1 As New Dictionary(Of String, String)
+        Dim dicCom2 As New Dictionary(Of String, String)
+        Dim dicCom3 As New Dictionary(Of String, String)
+        Dim dicCom4 As New Dictionary(Of String, String)
         With Me.cmbfield
             ' The blank first entry means no amount field is preselected.
-            codeFIELD.Add(" ", " ")
-            codeFIELD.Add("1", "1 본인부담금")
-            codeFIELD.Add("2", "2 청구금액")
-            codeFIELD.Add("3", "3 장애인의료비")
-            codeFIELD.Add("4", "4 지원금")
-            codeFIELD.Add("5", "5 지원금(희귀)")
-            codeFIELD.Add("6", "6 상한초과금")
-            codeFIELD.Add("7", "7 보훈청구액")
-            .DataSource = New BindingSource(codeFIELD, Nothing)
+            dicField.Add(" ", " ")
+            dicField.Add("1", "1 본인부담금")
+            dicField.Add("2", "2 청구금액")
+            dicField.Add("3", "3 장애인의료비")
+            dicField.Add("4", "4 지원금")
+            dicField.Add("5", "5 지원금(희귀)")
+            dicField.Add("6", "6 상한초과금")
+            dicField.Add("7", "7 보훈청구액")
+            .DataSource = New BindingSource(dicField, Nothing)
             .DisplayMember = "Value"
             .ValueMember = "Key"
             .SelectedIndex = 0
@@ -31,41 +31,41 @@ Partial Public Class frmAcctInterface
         Call KibonSetting(3)
 
         With Me.cmbcomment1
-            cmb1.Add("0", "0 없음")
-            cmb1.Add("1", "1 차트번호") : cmb1.Add("2", "2 수진자명")
-            cmb1.Add("3", "3 시작일자") : cmb1.Add("4", "4 종료일자")
-            cmb1.Add("5", "5 청구유형")
-            .DataSource = New BindingSource(cmb1, Nothing)
+            dicCom1.Add("0", "0 없음")
+            dicCom1.Add("1", "1 차트번호") : dicCom1.Add("2", "2 수진자명")
+            dicCom1.Add("3", "3 시작일자") : dicCom1.Add("4", "4 종료일자")
+            dicCom1.Add("5", "5 청구유형")
+            .DataSource = New BindingSource(dicCom1, Nothing)
             .DisplayMember = "Value"
             .ValueMember = "Key"
             .SelectedIndex = 0
         End With
         With Me.cmbcomment2
-            cmb2.Add("0", "0 없음")
-            cmb2.Add("1", "1 차트번호") : cmb2.Add("2", "2 수진자명")
-            cmb2.Add("3", "3 시작일자") : cmb2.Add("4", "4 종료일자")
-            cmb2.Add("5", "5 청구유형")
-            .DataSource = New BindingSource(cmb2, Nothing)
+            dicCom2.Add("0", "0 없음")
+            dicCom2.Add("1", "1 차트번호") : dicCom2.Add("2", "2 수진자명")
+            dicCom2.Add("3", "3 시작일자") : dicCom2.Add("4", "4 종료일자")
+            dicCom2.Add("5", "5 청구유형")
+            .DataSource = New BindingSource(dicCom2, Nothing)
             .DisplayMember = "Value"
             .ValueMember = "Key"
             .SelectedIndex = 0
         End With
         With Me.cmbcomment3
-            cmb3.Add("0", "0 없음")
-            cmb3.Add("1", "1 차트번호") : cmb3.Add("2", "2 수진자명")
-            cmb3.Add("3", "3 시작일자") : cmb3.Add("4", "4 종료일자")
-            cmb3.Add("5", "5 청구유형")
-            .DataSource = New BindingSource(cmb3, Nothing)
+            dicCom3.Add("0", "0 없음")
+            dicCom3.Add("1", "1 차트번호") : dicCom3.Add("2", "2 수진자명")
+            dicCom3.Add("3", "3 시작일자") : dicCom3.Add("4", "4 종료일자")
+            dicCom3.Add("5", "5 청구유형")
+            .DataSource = New BindingSource(dicCom3, Nothing)
             .DisplayMember = "Value"
             .ValueMember = "Key"
             .SelectedIndex = 0
         End With
         With Me.cmbcomment4
-            cmb4.Add("0", "0 없음")
-            cmb4.Add("1", "1 차트번호") : cmb4.Add("2", "2 수진자명")
-            cmb4.Add("3", "3 시작일자") : cmb4.Add("4", "4 종료일자")
-            cmb4.Add("5", "5 청구유형")
-            .DataSource = New BindingSource(cmb4, Nothing)
+            dicCom4.Add("0", "0 없음")
+            dicCom4.Add("1", "1 차트번호") : dicCom4.Add("2", "2 수진자명")
+            dicCom4.Add("3", "3 시작일자") : dicCom4.Add("4", "4 종료일자")
+            dicCom4.Add("5", "5 청구유형")
+            .DataSource = New BindingSource(dicCom4, Nothing)
             .DisplayMember = "Value"
             .ValueMember = "Key"
             .SelectedIndex = 0
@@ -78,7 +78,6 @@ Partial Public Class frmAcctInterface
         Dim myDT As DataTable
 
         Dim mylen As Integer
-        Dim myLenMyung As Integer
         Dim nRow As Integer
         Dim i As Integer
         Dim kCode As String
@@ -115,7 +114,6 @@ Partial Public Class frmAcctInterface
                 Application.DoEvents()
 
                 mylen = Len(Trim(MyRow("jh_saupkiho") & ""))
-                myLenMyung = Len(Trim(MyRow("jh_saupmyung") & ""))
 
                 ' Dictionary.Add throws on a duplicate key, so the same jh_saupkiho appearing
                 ' under both '07' and '08' stops this method. Space throws when the code is longer
@@ -192,15 +190,15 @@ Partial Public Class frmAcctInterface
 
     Private Sub KibonSetting(ByVal Gubun As Integer)
         Dim strCOCD As String
-        Dim yuhyung As New Dictionary(Of String, String)
+        Dim weibgu As New Dictionary(Of String, String)
         Dim drcr As New Dictionary(Of String, String)
         Dim logic As New Dictionary(Of String, String)
 
         With Me.cmbweibgu
-            yuhyung.Add("1", "1 입원")
-            yuhyung.Add("2", "2 외래")
+            weibgu.Add("1", "1 입원")
+            weibgu.Add("2", "2 외래")
 
-            .DataSource = New BindingSource(yuhyung, Nothing)
+            .DataSource = New BindingSource(weibgu, Nothing)
             .DisplayMember = "Value"
             .ValueMember = "Key"
             .SelectedIndex = 0
@@ -311,9 +309,9 @@ Partial Public Class frmAcctInterface
 
     Private Sub btnSend_bigup_Click(sender As Object, e As EventArgs) Handles btnSend_bigup.Click
         Dim nRow As Integer
-        Dim xRec As BigupRecord
+        Dim biR As BigupRecord
         Dim LastRow As Integer
-        xRec = Nothing
+        biR = Nothing
         ' This is -1 when the sheet has no data; then nothing is sent and the buttons are left as
         ' they were.
         LastRow = Me.sprBigup.Sheets(0).GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data)
@@ -333,29 +331,29 @@ Partial Public Class frmAcctInterface
 
                             ' One record is reused for every row. BigupRecordClear is called on it
                             ' before this row's fields are filled in.
-                            Call BigupRecordClear(xRec)
+                            Call BigupRecordClear(biR)
 
-                            xRec.Auto = .Cells(nRow, .Columns("auto").Index).Value
-                            xRec.Saup = .Cells(nRow, .Columns("saup").Index).Value
+                            biR.Auto = .Cells(nRow, .Columns("auto").Index).Value
+                            biR.Saup = .Cells(nRow, .Columns("saup").Index).Value
                             ' "YYYY-MM-DD" becomes "YYYYMMDD".
-                            xRec.Ymd = Replace(.Cells(nRow, .Columns("ymd").Index).Value, "-", "")
-                            xRec.Chart = .Cells(nRow, .Columns("chart").Index).Value
-                            xRec.Suname = .Cells(nRow, .Columns("suname").Index).Value
-                            xRec.Weibgu = .Cells(nRow, .Columns("weibgu").Index).Value
-                            xRec.Yuh = .Cells(nRow, .Columns("yuhyung").Index).Value
-                            xRec.Jinchal = .Cells(nRow, .Columns("jinchal").Index).Value
-                            xRec.Code = .Cells(nRow, .Columns("코드").Index).Value
-                            xRec.Myung = .Cells(nRow, .Columns("명칭").Index).Value
+                            biR.Ymd = Replace(.Cells(nRow, .Columns("ymd").Index).Value, "-", "")
+                            biR.Chart = .Cells(nRow, .Columns("chart").Index).Value
+                            biR.Suname = .Cells(nRow, .Columns("suname").Index).Value
+                            biR.Weibgu = .Cells(nRow, .Columns("weibgu").Index).Value
+                            biR.Yuh = .Cells(nRow, .Columns("yuhyung").Index).Value
+                            biR.Jinchal = .Cells(nRow, .Columns("jinchal").Index).Value
+                            biR.Code = .Cells(nRow, .Columns("코드").Index).Value
+                            biR.Myung = .Cells(nRow, .Columns("명칭").Index).Value
                             ' Commas are removed before Val, so "12,500" gives 12500. Text that is
                             ' not a number gives 0.
-                            xRec.Kumak = Val(Replace(.Cells(nRow, .Columns("금액").Index).Value, ",", ""))
-                            xRec.Dept = .Cells(nRow, .Columns("부서코드").Index).Value
-                            xRec.Gaesan = .Cells(nRow, .Columns("gaesan").Index).Value
+                            biR.Kumak = Val(Replace(.Cells(nRow, .Columns("금액").Index).Value, ",", ""))
+                            biR.Dept = .Cells(nRow, .Columns("부서코드").Index).Value
+                            biR.Gaesan = .Cells(nRow, .Columns("gaesan").Index).Value
 
                             ' Each row is sent and then updated before the next row is read.
-                            Call biRSend(xRec)
+                            Call biRSend(biR)
 
-                            Call bigupUpdate(xRec)
+                            Call bigupUpdate(biR)
 
                         End If
                     End If

@@ -339,16 +339,16 @@ Partial Public Class frmAcctInterface
     ''' every call, so the previous category's items are replaced, not appended.
     ''' </summary>
     Private Sub bigupSetting()
-        Dim dicPac As New Dictionary(Of String, String)
+        Dim dicField As New Dictionary(Of String, String)
         Dim dicCom1 As New Dictionary(Of String, String)
         Dim dicCom2 As New Dictionary(Of String, String)
         Dim dicCom3 As New Dictionary(Of String, String)
         Dim dicCom4 As New Dictionary(Of String, String)
 
         With cmbfield
-            dicPac.Add(" ", " ")
-            dicPac.Add("1", "1 " & "비급여코드")
-            .DataSource = New BindingSource(dicPac, Nothing)
+            dicField.Add(" ", " ")
+            dicField.Add("1", "1 " & "비급여코드")
+            .DataSource = New BindingSource(dicField, Nothing)
             .DisplayMember = "Value"
             .ValueMember = "Key"
             ' Index 1 preselects the single real field; index 0 is the blank entry.
@@ -415,21 +415,21 @@ Partial Public Class frmAcctInterface
 
 #Region "수납셋팅"
     Private Sub snSetting()
-        Dim dicPac As New Dictionary(Of String, String)
+        Dim dicField As New Dictionary(Of String, String)
         Dim dicCom1 As New Dictionary(Of String, String)
         Dim dicCom2 As New Dictionary(Of String, String)
         Dim dicCom3 As New Dictionary(Of String, String)
         Dim dicCom4 As New Dictionary(Of String, String)
 
         With cmbfield
-            dicPac.Add(" ", " ")
+            dicField.Add(" ", " ")
             ' Keys 1 to 5 must match the ac_field labels AccountList shows for category 2.
-            dicPac.Add("1", "1 " & "현금")
-            dicPac.Add("2", "2 " & "현금영수증")
-            dicPac.Add("3", "3 " & "카드")
-            dicPac.Add("4", "4 " & "할인금액")
-            dicPac.Add("5", "5 " & "통장입금")
-            .DataSource = New BindingSource(dicPac, Nothing)
+            dicField.Add("1", "1 " & "현금")
+            dicField.Add("2", "2 " & "현금영수증")
+            dicField.Add("3", "3 " & "카드")
+            dicField.Add("4", "4 " & "할인금액")
+            dicField.Add("5", "5 " & "통장입금")
+            .DataSource = New BindingSource(dicField, Nothing)
             .DisplayMember = "Value"
             .ValueMember = "Key"
             ' Unlike bigupSetting, no field is preselected: index 0 is the blank entry.
