@@ -1,4 +1,4 @@
-' The program's grid helpers (FarPoint Spread stand-in in stubs/Spread), written for this project from their callers.
+' The program's grid helpers, on the FarPoint Spread grid (stand-in in stubs/Spread).
 Imports FarPoint.Win.Spread
 
 Namespace pelnodexModComSpread

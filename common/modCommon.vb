@@ -99,7 +99,7 @@ Namespace pelnodexModCommon
                 End Using
             Catch ex As Exception
                 ErrLog2(ex.Message & " : " & sql)
-                If Not (TypeOf ex Is MySqlException AndAlso DirectCast(ex, MySqlException).Number = 1050) Then Msg(ex.Message)
+                If Not (TypeOf ex Is MySqlException AndAlso DirectCast(ex, MySqlException).Number = MySqlErrorCode.TableExists) Then Msg(ex.Message)
                 Return failed
             Finally
                 If prev IsNot Nothing Then

@@ -81,12 +81,10 @@ Public Class frmAcctBigup
     Private Sub sprBigup_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles sprBigup.CellDoubleClick
         Dim ImsiCode As String
         Dim ImsiMyung As String
-        Dim ImsiLen As Integer
 
         With sprBigup.Sheets(0)
             ImsiCode = .Cells(e.Row, 0).Value
             ImsiMyung = .Cells(e.Row, 2).Value
-            ImsiLen = Len(ImsiCode)
 
             With MainForm.sprBigupList.sheets(0)
                 ' The pick goes below the last row holding data, and a row is added so there is

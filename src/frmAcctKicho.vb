@@ -18,21 +18,17 @@ Public Class frmAcctKicho
     End Function
 
     Private Sub btnDel_Click(sender As Object, e As EventArgs) Handles btnDel.Click
-        Dim SaupNo As String
+        Dim Saup As String
         Dim weibgu As String
         Dim yuhyung As String
         Dim DeptCode As String
-        Dim DeptName As String
-        Dim DC As String
 
         Dim Sql As String
 
-        SaupNo = cmbSaup.SelectedValue
+        Saup = cmbSaup.SelectedValue
         yuhyung = cmbYuhyung.SelectedValue
         weibgu = cmbweibgu.SelectedValue
         DeptCode = cmbdept.SelectedValue
-        DeptName = cmbdept.SelectedText
-        DC = chkDC.CheckValue
 
         ' Nothing is deleted unless a department is selected, even though the department is not
         ' part of the match.
@@ -43,7 +39,7 @@ Public Class frmAcctKicho
         ' The match uses only owner, type and in/outpatient case, so every row for that
         ' combination is removed, whatever its ab_dc.
         Sql = " DELETE FROM acctbase "
-        Sql = Sql & " WHERE ab_saup = '" & SqlValue(SaupNo) & "' "
+        Sql = Sql & " WHERE ab_saup = '" & SqlValue(Saup) & "' "
         Sql = Sql & " AND ab_yuhyung = '" & SqlValue(yuhyung) & "' "
         Sql = Sql & " AND ab_weibgu= '" & SqlValue(weibgu) & "' "
 
@@ -58,18 +54,17 @@ Public Class frmAcctKicho
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        Dim SaupNo As String
+        Dim Saup As String
         Dim weibgu As String
         Dim yuhyung As String
         Dim TrCode As String
         Dim TrCodeName As String
         Dim DeptCode As String
         Dim DeptName As String
-        Dim DC As String
 
         Dim Sql As String
 
-        SaupNo = cmbSaup.SelectedValue
+        Saup = cmbSaup.SelectedValue
         yuhyung = cmbYuhyung.SelectedValue
         weibgu = cmbweibgu.SelectedValue
         TrCode = cmbtrcode.SelectedValue
@@ -85,8 +80,6 @@ Public Class frmAcctKicho
         End If
         If Trim(TrCodeName) = "" Then TrCodeName = Trim(Mid(cmbtrcode.Text, Len(TrCode & "") + 1))
 
-        DC = chkDC.CheckValue
-
         If yuhyung = "" Then
             Call Msg("유형을 확인하세요!", MessageBoxButtons.OK, 1, "")
             Exit Sub
@@ -97,7 +90,7 @@ Public Class frmAcctKicho
         ' ab_dc is always written as '0', saving the same owner, type and in/outpatient case again
         ' overwrites the earlier row instead of adding one.
         Sql = " REPLACE INTO acctbase (ab_saup, ab_weibgu, ab_yuhyung, ab_trcode, ab_trmyung, ab_dept, ab_deptmyung, ab_dc )"
-        Sql = Sql & " VALUES ( '" & SqlValue(SaupNo) & "', '" & SqlValue(weibgu) & "', '" & SqlValue(yuhyung) & "', '" & SqlValue(TrCode) & "', '" & SqlValue(TrCodeName) & "', "
+        Sql = Sql & " VALUES ( '" & SqlValue(Saup) & "', '" & SqlValue(weibgu) & "', '" & SqlValue(yuhyung) & "', '" & SqlValue(TrCode) & "', '" & SqlValue(TrCodeName) & "', "
         Sql = Sql & " '" & SqlValue(DeptCode) & "', '" & SqlValue(DeptName) & "', '0' )"
 
         Call My_EXECUTE(myCon, Sql, "")
@@ -125,17 +118,17 @@ Public Class frmAcctKicho
         Dim CoCode As String
 
         Dim datasource1 As New Dictionary(Of String, String)()
-        Dim ds1 As ComboBoxEx
+        Dim cmb1 As ComboBoxEx
 
         Dim datasource2 As New Dictionary(Of String, String)()
-        Dim ds2 As ComboBoxEx
+        Dim cmb2 As ComboBoxEx
 
         Call SpreadSetCursor(Me)
 
         Call TableCreate()
 
         'COMBO BOX SETTING===========================================================
-        ds1 = cmbYuhyung
+        cmb1 = cmbYuhyung
         ' The keys are the codes stored in ab_yuhyung (VARCHAR(2)). They must stay two characters
         ' wide.
         datasource1.Add("04", "4 보험")
@@ -146,21 +139,21 @@ Public Class frmAcctKicho
         datasource1.Add("09", "9 보험100")
 
         Dim bs1 As New BindingSource(datasource1, Nothing)
-        ds1.DataSource = bs1
-        ds1.DisplayMember = "Value"
-        ds1.ValueMember = "Key"
-        ds1.SelectedIndex = 0
+        cmb1.DataSource = bs1
+        cmb1.DisplayMember = "Value"
+        cmb1.ValueMember = "Key"
+        cmb1.SelectedIndex = 0
 
 
-        ds2 = cmbweibgu
+        cmb2 = cmbweibgu
         datasource2.Add("1", "1 입원")
         datasource2.Add("2", "2 외래")
 
         Dim bs2 As New BindingSource(datasource2, Nothing)
-        ds2.DataSource = bs2
-        ds2.DisplayMember = "Value"
-        ds2.ValueMember = "Key"
-        ds2.SelectedIndex = 0
+        cmb2.DataSource = bs2
+        cmb2.DisplayMember = "Value"
+        cmb2.ValueMember = "Key"
+        cmb2.SelectedIndex = 0
 
         Call ComboSaupSet2(cmbSaup, False)
 
@@ -208,14 +201,14 @@ Public Class frmAcctKicho
     End Sub
 
     Private Sub AcctBaseList()
-        Dim SaupNo As String
+        Dim Saup As String
 
         Dim Sql As String
         Dim rsData As DataTable
         Dim sTerm As String
         Dim objSheet As FarPoint.Win.Spread.SheetView
 
-        SaupNo = cmbSaup.SelectedValue
+        Saup = cmbSaup.SelectedValue
         Sql = ""
         objSheet = sprAcctbase.Sheets(0)
         If objSheet.RowCount > 0 Then
@@ -238,7 +231,7 @@ Public Class frmAcctKicho
         sTerm = sTerm & vbCrLf & " ab_trcode, ab_trmyung, ab_dept, ab_deptmyung, "
         sTerm = sTerm & vbCrLf & " ab_saup,ab_yuhyung,ab_weibgu, ab_dc  FROM acctbase "
 
-        Sql = Sql & sTerm & " WHERE ab_saup = '" & SqlValue(SaupNo) & "' "
+        Sql = Sql & sTerm & " WHERE ab_saup = '" & SqlValue(Saup) & "' "
         ' Rows with ab_dc = '1' are never listed.
         sTerm = " AND ab_dc <> '1' "
         sTerm = sTerm & " ORDER BY ab_yuhyung, ab_weibgu  "

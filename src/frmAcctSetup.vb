@@ -37,29 +37,29 @@ Public Class frmAcctSetup
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         Dim cStrIP As String = Trim(txtIP.Text)
-        If Trim(cStrIP) = "" OrElse IsNumeric(Replace(cStrIP, ".", "")) = False OrElse UBound(Split(cStrIP, ".")) <> 3 Then
+        If cStrIP = "" OrElse IsNumeric(Replace(cStrIP, ".", "")) = False OrElse UBound(Split(cStrIP, ".")) <> 3 Then
             MsgBox("회계서버 IP를 확인하세요.!!", MsgBoxStyle.Information, "예제회사")
             Exit Sub
         End If
 
         Dim cStrPort As String = Trim(txtPort.Text)
-        If Trim(cStrPort) = "" OrElse IsNumeric(cStrPort) = False Then
+        If cStrPort = "" OrElse IsNumeric(cStrPort) = False Then
             MsgBox("회계서버 Port를 확인하세요.!!", MsgBoxStyle.Information, "예제회사")
             Exit Sub
         End If
         Dim cStrDbName As String = Trim(txtDbName.Text)
-        If Trim(cStrDbName) = "" Then
+        If cStrDbName = "" Then
             MsgBox("DB 이름을 확인하세요.!!", MsgBoxStyle.Information, "예제회사")
             Exit Sub
         End If
         Dim cStrID As String = Trim(txtID.Text)
-        If Trim(cStrID) = "" Then
+        If cStrID = "" Then
             MsgBox("아이디를 확인하세요.!!", MsgBoxStyle.Information, "예제회사")
             Exit Sub
         End If
         ' Trimmed like the others, so leading or trailing spaces in a password are never kept.
         Dim cStrPassword As String = Trim(txtPassword.Text)
-        If Trim(cStrPassword) = "" Then
+        If cStrPassword = "" Then
             MsgBox("패스워드를 확인하세요.!!", MsgBoxStyle.Information, "예제회사")
             Exit Sub
         End If
@@ -78,28 +78,28 @@ Public Class frmAcctSetup
     Private Sub btnTest_Click(sender As Object, e As EventArgs) Handles btnTest.Click
         ' These checks mirror btnSave_Click; change both together.
         Dim cStrIP As String = Trim(txtIP.Text)
-        If Trim(cStrIP) = "" OrElse IsNumeric(Replace(cStrIP, ".", "")) = False OrElse UBound(Split(cStrIP, ".")) <> 3 Then
+        If cStrIP = "" OrElse IsNumeric(Replace(cStrIP, ".", "")) = False OrElse UBound(Split(cStrIP, ".")) <> 3 Then
             MsgBox("회계서버 IP를 확인하세요.!!", MsgBoxStyle.Information, "예제회사")
             Exit Sub
         End If
 
         Dim cStrPort As String = Trim(txtPort.Text)
-        If Trim(cStrPort) = "" OrElse IsNumeric(cStrPort) = False Then
+        If cStrPort = "" OrElse IsNumeric(cStrPort) = False Then
             MsgBox("회계서버 Port를 확인하세요.!!", MsgBoxStyle.Information, "예제회사")
             Exit Sub
         End If
         Dim cStrDbName As String = Trim(txtDbName.Text)
-        If Trim(cStrDbName) = "" Then
+        If cStrDbName = "" Then
             MsgBox("DB 이름을 확인하세요.!!", MsgBoxStyle.Information, "예제회사")
             Exit Sub
         End If
         Dim cStrID As String = Trim(txtID.Text)
-        If Trim(cStrID) = "" Then
+        If cStrID = "" Then
             MsgBox("아이디를 확인하세요.!!", MsgBoxStyle.Information, "예제회사")
             Exit Sub
         End If
         Dim cStrPassword As String = Trim(txtPassword.Text)
-        If Trim(cStrPassword) = "" Then
+        If cStrPassword = "" Then
             MsgBox("패스워드를 확인하세요.!!", MsgBoxStyle.Information, "예제회사")
             Exit Sub
         End If

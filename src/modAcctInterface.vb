@@ -693,7 +693,7 @@ Module modAcctInterface
 
     End Sub
 
-    Public Function CoCdSearch(Num As String) As String
+    Public Function CoCdSearch(saupNo As String) As String
 
         Dim SqlMsg As String
         Dim NoRst As DataTable
@@ -704,7 +704,7 @@ Module modAcctInterface
 
         SqlMsg = " SELECT * FROM za_company_dorritor "
         ' Hyphens are stripped before matching, so "123-45-67890" is looked up as "1234567890".
-        SqlMsg = SqlMsg & " WHERE reg_nb = '" & Replace(Replace(Num, "-", ""), "'", "''") & "' "
+        SqlMsg = SqlMsg & " WHERE reg_nb = '" & Replace(Replace(saupNo, "-", ""), "'", "''") & "' "
         ' The latest fr_dt comes first and a tie goes to the highest co_cd. No match returns "".
         SqlMsg = SqlMsg & " ORDER BY fr_dt DESC, co_cd DESC "
 
@@ -718,28 +718,28 @@ Module modAcctInterface
 
     End Function
 
-    Public Function DivCdSearch(Num As String) As String
+    Public Function DivCdSearch(saupNo As String) As String
 
         Dim SqlMsg As String
         Dim NoRst As DataTable
-        Dim sCocd As String
+        Dim sDivcd As String
 
         DivCdSearch = ""
-        sCocd = ""
+        sDivcd = ""
 
         SqlMsg = " SELECT * FROM za_div_dorritor "
         ' Unlike CoCdSearch, hyphens are kept here. The first div_cd by ascending co_cd is
         ' returned, or "" when there is none.
-        SqlMsg = SqlMsg & " WHERE reg_nb = '" & Replace(Num, "'", "''") & "' "
+        SqlMsg = SqlMsg & " WHERE reg_nb = '" & Replace(saupNo, "'", "''") & "' "
         SqlMsg = SqlMsg & " ORDER BY co_cd ASC "
 
         NoRst = MSSQL_SELECT(msCon, SqlMsg, "")
         If NoRst.Rows.Count > 0 Then
-            sCocd = Trim(NoRst.Rows(0).Item("div_cd") & "")
+            sDivcd = Trim(NoRst.Rows(0).Item("div_cd") & "")
         End If
         NoRst = Nothing
 
-        DivCdSearch = sCocd
+        DivCdSearch = sDivcd
 
     End Function
 

@@ -1,6 +1,6 @@
 -- Stands in for the accounting server (SQL Server): the schema of the MariaDB database that
--- AcctServer runs the program's SQL Server statements on. Columns as shared/gaps/schema.md §2 lists
--- them, plainest form, no data rows (test fixtures add them). Load with:
+-- AcctServer runs the program's SQL Server statements on. Columns as the program's statements
+-- use them, plainest form, no data rows (test fixtures add them). Load with:
 --   mysql -uroot < stubs/AcctServer/schema.sql
 DROP DATABASE IF EXISTS dzicube;
 CREATE DATABASE dzicube CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci;
